@@ -1,0 +1,40 @@
+Public Class TemplateForm20
+    ''' <summary>
+    ''' Set True by any watched change; nothing in this class resets it.
+    ''' </summary>
+    Protected j As Boolean = False
+
+    ''' <summary>
+    ''' Values set before this call don't mark the form; calling it twice attaches each handler
+    ''' twice.
+    ''' </summary>
+    Protected Sub SetChangeWatch()
+        For Each ctlX As Control In MyBase.Controls
+            SetChange(ctlX)
+        Next
+    End Sub
+
+    Protected Sub SetChange(ByVal ctlX As Control)
+        For Each obj As Object In ctlX.Controls
+            SetChange(obj)
+        Next
+
+        If TypeOf ctlX Is DevExpress.XtraEditors.CheckEdit Then
+            AddHandler DirectCast(ctlX, DevExpress.XtraEditors.CheckEdit).CheckedChanged, AddressOf Modificato
+        End If
+
+        ' Exact type-name match, so subclasses are not watched, unlike the TypeOf check for
+        ' CheckEdit.
+        Select Case ctlX.GetType.Name
+            Case "TextBox"
+                AddHandler ctlX.TextChanged, AddressOf Modificato
+            Case "ComboBox"
+                AddHandler DirectCast(ctlX, ComboBox).SelectedIndexChanged, AddressOf Modificato
+        End Select
+    End Sub
+
+    Private Sub Modificato(ByVal sender As Object, ByVal e As EventArgs)
+        j = True
+
+    End Sub
+End Class
