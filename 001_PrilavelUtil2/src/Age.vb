@@ -1,6 +1,5 @@
 Imports System
 Imports System.Drawing
-Imports System.Windows.Forms
 Imports Microsoft.VisualBasic
 
 ' Contiene gli enum e le strutture utilizzati dall'assembly.
