@@ -15,4 +15,7 @@ Partial Class EditOrdineForm
         End Set
     End Property
 
+    Public Sub LoadOrdine()
+    End Sub
+
 End Class

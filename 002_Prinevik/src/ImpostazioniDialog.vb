@@ -49,13 +49,13 @@ Public Class ImpostazioniDialog
             SetChangeWatch()
 
         Catch ex As Exception
-            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ShowError, ex)
+            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ProcFail, ex)
         End Try
     End Sub
 
     Private Sub ImpostazioniDialog_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If HasChanged Then
-            Dim result = MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.AskSave)
+            Dim result = MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.SaveData)
             If result = Windows.Forms.DialogResult.Cancel Then
                 e.Cancel = True
                 Exit Sub
@@ -107,7 +107,7 @@ Public Class ImpostazioniDialog
             Return True
 
         Catch ex As Exception
-            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ShowError, ex)
+            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ProcFail, ex)
         End Try
     End Function
 
@@ -166,11 +166,11 @@ Public Class ImpostazioniDialog
             If esito.Success Then
                 MessageBox.Show("Il test è stato eseguito correttamente.", "Test invio email", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ShowError, esito.[Error])
+                MsgBoxManager.ShowMessage(esito.[Error], MessageBoxIcon.Error, MessageBoxButtons.OK)
             End If
 
         Catch ex As Exception
-            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ShowError, ex)
+            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ProcFail, ex)
         Finally
             Me.Cursor = Cursors.Arrow
         End Try

@@ -89,7 +89,7 @@ Public Class MainForm
         Try
             System.Diagnostics.Process.Start("http://help.ordini-online.example/Help/home.htm")
         Catch ex As Exception
-            ShowMessage(msgToShow.MsgErrorGenericException, ex)
+            ShowMessage(msgToShow.ProcFail, ex)
         End Try
 
     End Sub

@@ -5,6 +5,18 @@ Public Class TemplateForm20
     Protected j As Boolean = False
 
     ''' <summary>
+    ''' True once a watched control has changed; a form that saves its changes sets it back to False.
+    ''' </summary>
+    Protected Property HasChanged As Boolean
+        Get
+            Return j
+        End Get
+        Set(value As Boolean)
+            j = value
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Values set before this call don't mark the form; calling it twice attaches each handler
     ''' twice.
     ''' </summary>

@@ -80,7 +80,7 @@ Partial Public Class ordineForm
         If bwDestinazioni.IsBusy Then bwDestinazioni.CancelAsync()
 
         If _changed Then
-            Dim qSave As DialogResult = ShowMessage(msgToShow.saveyesnocancel)
+            Dim qSave As DialogResult = ShowMessage(msgToShow.SaveData)
             ' Cancel keeps the form open. No closes and discards the changes.
             If qSave = DialogResult.Cancel Then
                 e.Cancel = True

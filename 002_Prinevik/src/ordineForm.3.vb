@@ -281,7 +281,7 @@ Partial Public Class ordineForm
             Return True
 
         Catch ex As Exception
-            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.exception, ex)
+            MsgBoxManager.ShowMessage(MsgBoxManager.msgToShow.ProcFail, ex)
             Return False
         End Try
 

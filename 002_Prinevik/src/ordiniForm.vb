@@ -40,7 +40,7 @@ Public Class ordiniForm
             ' This check item matches the combo's starting choice.
             Me.bci6Mesi.Checked = True
         Catch ex As Exception
-            ShowMessage(msgToShow.MsgError, ex)
+            ShowMessage(msgToShow.ProcFail, ex)
         End Try
     End Sub
 
@@ -115,7 +115,7 @@ Public Class ordiniForm
             If Me.GridView1.RowCount = 0 Then
                 ShowMessage("Non ci sono ordini da inviare.", MessageBoxIcon.Information, MessageBoxButtons.OK)
             Else
-                Dim ord As Ordine = OrdineService.GetOrdine(CInt(Me.GridView1.GetFocusedRowCellValue("IDORDINE")))
+                Dim ord As OrdineInfo = OrdineService.GetOrdine(CInt(Me.GridView1.GetFocusedRowCellValue("IDORDINE")))
                 ' The sent state comes from the service, not from the grid cell.
                 If ord.Inviato Then
                     If MessageBox.Show("L'ordine è già stato inviato. Lo vuoi inviare nuovamente ?", "Conferma di invio", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
@@ -133,12 +133,12 @@ Public Class ordiniForm
                     ' segna l'ordine come inviato
                     Me.GridView1.SetRowCellValue(Me.GridView1.FocusedRowHandle, "INVIATO", True)
                     OrdineService.ImpostaComeInviato(idOrdine)
-
-                    ShowMessage(msgToShow.MsgWarning)
+                Else
+                    ShowMessage(msgToShow.ProcFail)
                 End If
             End If
         Catch ex As Exception
-            ShowMessage(msgToShow.MsgError, ex)
+            ShowMessage(msgToShow.ProcFail, ex)
         Finally
             ' The Finally block also restores the cursor after the early Return.
             Me.Cursor = Cursors.Arrow
@@ -150,7 +150,7 @@ Public Class ordiniForm
             If Me.GridView1.RowCount = 0 Then
                 ShowMessage("Non ci sono ordini da modificare.", MessageBoxIcon.Information, MessageBoxButtons.OK)
             Else
-                Dim ord As Ordine = OrdineService.GetOrdine(CInt(Me.GridView1.GetFocusedRowCellValue("IDORDINE")))
+                Dim ord As OrdineInfo = OrdineService.GetOrdine(CInt(Me.GridView1.GetFocusedRowCellValue("IDORDINE")))
                 If ord.Inviato Then
                     ShowMessage("L'ordine è già stato inviato e non può essere modificato.", MessageBoxIcon.Information, MessageBoxButtons.OK)
                 Else
@@ -168,7 +168,7 @@ Public Class ordiniForm
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
-            ShowMessage(msgToShow.MsgError, ex)
+            ShowMessage(msgToShow.ProcFail, ex)
         End Try
     End Sub
 
@@ -189,7 +189,7 @@ Public Class ordiniForm
                 End If
             End If
         Catch ex As Exception
-            ShowMessage(msgToShow.MsgError, ex)
+            ShowMessage(msgToShow.ProcFail, ex)
         End Try
 
     End Sub

@@ -1,0 +1,3 @@
+Public Class sincroForm
+    Inherits TemplateForm20
+End Class
