@@ -12,7 +12,8 @@ Namespace Global.System.Data.OleDb
     Friend Module AccessSql
         ''' <summary>
         ''' The SQLite statements for an Access statement: ALTER TABLE adding several columns gives one
-        ''' statement per column; each ? becomes a named parameter @p0, @p1, … of its statement.
+        ''' statement per column; each ? becomes a named parameter @p0, @p1, … of its statement (followed by
+        ''' a space: Access reads "=?WHERE" as two words).
         ''' </summary>
         Function ToSqlite(access As String) As List(Of SqliteStatement)
             Dim result As New List(Of SqliteStatement)
@@ -21,7 +22,7 @@ Namespace Global.System.Data.OleDb
                 Dim count = 0
                 Dim numbered = OutsideLiterals(statementText, Function(part) Regex.Replace(part, "\?", Function(m)
                                                                                               count += 1
-                                                                                              Return "@p" & (count - 1)
+                                                                                              Return "@p" & (count - 1) & " "
                                                                                           End Function))
                 result.Add(New SqliteStatement With {.Sql = numbered, .FirstParameter = parameter, .ParameterCount = count})
                 parameter += count
