@@ -16,9 +16,15 @@ Public Class ServerFixture
     Private ReadOnly _port As Integer
 
     Public Sub New()
+        Me.New(Nothing)
+    End Sub
+
+    ''' <summary>A server whose data the caller changes first.</summary>
+    Public Sub New(change As Action(Of XElement))
         Dim serverFolder = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "PrinevikServer", "bin", "Debug", "net48"))
         Directory.CreateDirectory(Outbox)
         Dati = XElement.Load(Path.Combine(serverFolder, "dati.xml"))
+        change?.Invoke(Dati)
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         _port = DirectCast(probe.LocalEndpoint, IPEndPoint).Port

@@ -11,6 +11,22 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Clicks a button or link as the user would: its tab page is brought to the front first.</summary>
+    Public Sub Premi(control As Control)
+        Dim parent = control.Parent
+        While parent IsNot Nothing
+            Dim page = TryCast(parent, TabPage)
+            If page IsNot Nothing Then DirectCast(page.Parent, TabControl).SelectedTab = page
+            parent = parent.Parent
+        End While
+        Dim link = TryCast(control, LinkLabel)
+        If link Is Nothing Then
+            DirectCast(control, Button).PerformClick()
+        Else
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        End If
+    End Sub
+
     Public ReadOnly Property Impostazioni As Global.Prinevik.My.MySettings
         Get
             Return Global.Prinevik.My.MySettings.Default

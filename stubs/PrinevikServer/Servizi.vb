@@ -141,7 +141,7 @@ Public Class Servizi
     ''' <summary>Stores the message (messaggio.txt) and its attachments in a folder of the outbox; refuses one without recipients.</summary>
     Private Function AddEmailMessage(message As XElement) As XElement()
         Dim child = Function(parent As XElement, name As String) parent.Elements().FirstOrDefault(Function(e) e.Name.LocalName = name)
-        Dim list = Function(name As String) If(child(message, name)?.Elements().Select(Function(e) e.Value).ToList, New List(Of String))
+        Dim list = Function(name As String) If(child(message, name)?.Elements().Select(Function(e) e.Value).Where(Function(v) v.Trim <> "").ToList, New List(Of String))
         Dim x = XNamespace.Get(Service)
         If list("To").Count = 0 Then Return {New XElement(x + "Success", "false"), New XElement(x + "Error", "Il messaggio non ha destinatari.")}
         Dim folder = Path.Combine(_outbox, String.Format("email_{0:yyyyMMdd_HHmmss}_{1}", Now, Threading.Interlocked.Increment(_counter)))
