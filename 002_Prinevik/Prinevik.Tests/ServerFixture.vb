@@ -20,7 +20,7 @@ Public Class ServerFixture
     End Sub
 
     ''' <summary>A server whose data the caller changes first.</summary>
-    Public Sub New(change As Action(Of XElement))
+    Friend Sub New(change As Action(Of XElement))
         Dim serverFolder = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "PrinevikServer", "bin", "Debug", "net48"))
         Directory.CreateDirectory(Outbox)
         Dati = XElement.Load(Path.Combine(serverFolder, "dati.xml"))
