@@ -30,7 +30,7 @@ Module Program
         Console.Out.Flush()
         Do
             Dim client = listener.AcceptTcpClient()
-            Threading.Tasks.Task.Run(Sub() Serve(client, certificate, services))
+            Call New Threading.Thread(Sub() Serve(client, certificate, services)) With {.IsBackground = True}.Start()
         Loop
     End Function
 
@@ -46,19 +46,23 @@ Module Program
         Return If(options.ContainsKey(name), options(name), fallback)
     End Function
 
-    ''' <summary>One HTTP request over TLS: a SOAP envelope in, a SOAP envelope out.</summary>
+    ''' <summary>
+    ''' One HTTP request over TLS: a SOAP envelope in, a SOAP envelope out, then the connection is closed
+    ''' (a client waiting on a kept-alive connection from a window's thread does not get its answer under Mono).
+    ''' </summary>
     Private Sub Serve(client As TcpClient, certificate As X509Certificate2, services As Servizi)
         Try
             Using connection = client, tls As New SslStream(client.GetStream())
                 tls.AuthenticateAsServer(certificate, False, System.Security.Authentication.SslProtocols.Tls12, False)
                 Dim headers = ReadHeaders(tls)
                 If headers Is Nothing Then Return
+                If headers.ContainsKey("expect") Then Send(tls, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
                 Dim length = If(headers.ContainsKey("content-length"), CInt(headers("content-length")), 0)
                 Dim body(length - 1) As Byte
                 Dim read = 0
                 While read < length
                     Dim n = tls.Read(body, read, length - read)
-                    If n = 0 Then Exit While
+                    If n = 0 Then Return
                     read += n
                 End While
                 Dim status = "200 OK"
@@ -70,15 +74,20 @@ Module Program
                     answer = Servizi.Fault(ex.Message)
                 End Try
                 Dim bytes = Encoding.UTF8.GetBytes(answer)
-                Dim head = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Type: text/xml; charset=utf-8" & vbCrLf &
-                                                   "Content-Length: " & bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
-                tls.Write(head, 0, head.Length)
+                Send(tls, "HTTP/1.1 " & status & vbCrLf & "Content-Type: text/xml; charset=utf-8" & vbCrLf &
+                          "Content-Length: " & bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
                 tls.Write(bytes, 0, bytes.Length)
                 tls.Flush()
             End Using
         Catch ex As Exception
             Console.Error.WriteLine("Richiesta non servita: " & ex.Message)
         End Try
+    End Sub
+
+    Private Sub Send(stream As Stream, text As String)
+        Dim bytes = Encoding.ASCII.GetBytes(text)
+        stream.Write(bytes, 0, bytes.Length)
+        stream.Flush()
     End Sub
 
     ''' <summary>The request line's path as ":path" and the headers, lower case; Nothing when the client closed.</summary>
