@@ -16,6 +16,20 @@ Public Class TestDatabase
         GetType(Global.Prinevik.My.MyApplication).GetMethod("CheckDatabaseVersion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Global.Prinevik.My.MyProject.Application, Nothing)
     End Sub
 
+    ''' <summary>Two customers (one with a destination), three articles and a promotion, as a sync leaves them.</summary>
+    Public Sub Catalogo()
+        Query("INSERT INTO CLIENTI (COD_CF, RAG_SOC_CF, RAG_SOC_CF_INT, INDI_CF, CAP_CF, COMUNE_CF, PROVINCIA_CF, DES_PAGA, DES_TIPO_PORTO, RAGSOC_VETT, FLAG_IN_NOTA) VALUES " &
+              "('01001', 'Ferramenta Bianchi', 'S.n.c.', 'Via Roma 10', '20100', 'Milano', 'MI', 'Bonifico 30 gg', 'Franco', 'BRT', 'NO'), " &
+              "('01002', 'Edilizia Verdi', 'S.r.l.', 'Corso Italia 5', '10121', 'Torino', 'TO', 'Ri.Ba. 60 gg', 'Assegnato', 'SDA', 'SI')")
+        Query("INSERT INTO DESTINAZIONI (COD_CF, NUMDEST, DESCRIZIONE, CODZONA, INDIRIZZO, CAP, COMUNE, PROVINCIA, DESTDEFAULT, RIFERIMENTO_DEST_MERCE) " &
+              "VALUES ('01001', 1, 'Magazzino Bianchi', 'N1', 'Via Larga 3', '20090', 'Segrate', 'MI', 1, 'Sig. Neri')")
+        Query("INSERT INTO LISTINO (CDART, DESCRIZIONE, UM, PREZZO, GIACENZA, GIACENZA2, DATA, PROMO, DESCRPROMO, PESO, QTAMIN) VALUES " &
+              "('VITE10', 'Vite zincata 10 mm', 'PZ', 0.25, 500, '500', @p0, 0, NULL, 0.01, 10), " &
+              "('TASS08', 'Tassello nylon 8 mm', 'PZ', 0.12, 50, '50', @p0, 1, 'Natale', 0.005, NULL), " &
+              "('KIT01', 'Kit fissaggio completo', 'CF', 12.9, 0, 'composto', @p0, 1, 'Natale', 1.2, 1)", Today)
+        Query("INSERT INTO PROMO (PROMOID, DESCRIZIONE, PROMOMIN, PROMOMAX) VALUES (1, 'Natale', 5, 15), (2, 'Primavera', 2, 8)")
+    End Sub
+
     Public ReadOnly Property FilePath As String
         Get
             Return Path.Combine(Folder, "prinevik.mdb")

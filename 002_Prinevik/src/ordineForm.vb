@@ -29,11 +29,10 @@ Partial Public Class ordineForm
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
 
     ''' <summary>
-    ''' Only declared, never created here. The field is Nothing until a list is assigned, and any
-    ''' Add or Count before that throws NullReferenceException. It is not WithEvents and not a
-    ''' component, so the designer neither builds it nor disposes it.
+    ''' The order lines the grid shows. It is not WithEvents and not a component, so the designer
+    ''' neither builds it nor disposes it.
     ''' </summary>
-    Private righe As List(Of RigaInfo)
+    Private righe As New List(Of RigaInfo)
     ''' <summary>
     ''' Starts as False, since nothing in this declaration sets it.
     ''' </summary>

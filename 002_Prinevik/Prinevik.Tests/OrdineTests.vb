@@ -1,0 +1,85 @@
+''' <summary>A new order through ordineForm, as the user enters it.</summary>
+Public Class OrdineTests
+    Implements IDisposable
+
+    Private ReadOnly _db As New TestDatabase
+    Private ReadOnly _form As ordineForm
+
+    Public Sub New()
+        _db.Catalogo()
+        Utente("A", "agente1", "segreta1")
+        _form = New ordineForm
+        _form.Show()
+        Attendi(Function() _form.lkpListino.Enabled AndAlso _form.lkpPromo.Enabled AndAlso _form.SearchLookUpEditCliente.Enabled)
+        _form.SearchLookUpEditCliente.EditValue = "01001"
+        Attendi(Function() _form.lkpDestinazioni.Enabled)
+        _form.dtpConsegna.EditValue = Today.AddDays(7)
+        _form.txtNumero.Text = "A-17"
+    End Sub
+
+    ''' <summary>Chooses the article, types the quantity and presses Aggiungi, answering any message.</summary>
+    Private Function Aggiungi(cdart As String, qta As String) As List(Of String)
+        _form.lkpListino.EditValue = cdart
+        _form.txtQta.Text = qta
+        Using answer As New DialogAnswer("OK")
+            Premi(_form.btnAdd)
+            Return answer.Texts
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Save_WritesTheOrderAndItsLines()
+        Assert.Equal("Ferramenta Bianchi", _form.lblDitta.Text)
+        Assert.Equal("Bonifico 30 gg", _form.lblPagamento.Text)
+        Assert.Equal("Magazzino Bianchi", _form.txtDescDestMerce.Text)
+        Assert.Empty(Aggiungi("VITE10", "20"))
+        Assert.Empty(Aggiungi("TASS08", "5"))
+        Using answer As New DialogAnswer("No")
+            _form.bbiSalva.PerformClick()
+            Assert.Equal({"Vuoi inviare adesso l'ordine ?", "Vuoi stampare l'ordine ?"}, answer.Texts)
+        End Using
+        Dim id = CInt(_db.Query("SELECT MAX(IDORDINE) FROM ORDINI").Rows(0)(0))
+        Dim ordine = OrdineService.GetOrdine(id)
+        Assert.Equal("A-17", ordine.Numero)
+        Assert.Equal("01001", ordine.Cliente.COD_CF)
+        Assert.Equal(Today.AddDays(7), ordine.Consegna)
+        Assert.Equal({"VITE10", "TASS08"}, ordine.Righe.Select(Function(r) r.CdArt))
+        Assert.Equal({20, 5}, ordine.Righe.Select(Function(r) r.Qta))
+        Dim vite = ordine.Righe(0)
+        Assert.Equal(0.25D, vite.Prezzo)
+        Assert.Equal(Decimal.Round(0.25D * 20 * (1 - vite.Sconto1) * (1 - vite.Sconto2), 2), vite.ImportoNetto)
+        Assert.Equal(ordine.Righe.Sum(Function(r) r.ImportoNetto), ordine.Totale)
+        Assert.True(_form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Add_RefusesAQuantityBelowOneOrNotAMultipleOfTheMinimum()
+        Assert.Equal({"Non è possibile inserire quantità minori di 1"}, Aggiungi("VITE10", "0"))
+        Assert.Contains("Bisogna inserire multipli di 10", Aggiungi("VITE10", "15").Single)
+        Assert.Equal(0, _form.GridView1.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub ThePromotionDiscount_OutsideItsRangeIsRefused_InsideIsAppliedToItsLines()
+        Aggiungi("VITE10", "20")
+        Aggiungi("TASS08", "5")
+        _form.lkpPromo.EditValue = 1
+        _form.txtScExtra.EditValue = 0.2D
+        Using answer As New DialogAnswer("OK")
+            Premi(_form.btnExtra10)
+            Assert.StartsWith("Lo sconto consentito per la promozione Natale", answer.Texts.Single)
+        End Using
+        _form.txtScExtra.EditValue = 0.1D
+        Premi(_form.btnExtra10)
+        Assert.Equal({0D, 0.1D}, Enumerable.Range(0, 2).Select(Function(i) CDec(_form.GridView1.GetRowCellValue(i, "Sconto2"))))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not _form.IsDisposed Then
+            Using New DialogAnswer("No")
+                _form.Dispose()
+            End Using
+        End If
+        _db.Dispose()
+    End Sub
+End Class
