@@ -36,7 +36,7 @@ Public Class AvvioTests
     End Sub
 
     Private Function Version() As String
-        Return TestDatabase.Query(Path.Combine(DataFolder, "prinevik.mdb"), "SELECT VERSIONE FROM SOLVERSION WHERE MODULO='DB'").Rows(0)(0).ToString
+        Return TestDatabase.QueryFile(Path.Combine(DataFolder, "prinevik.mdb"), "SELECT VERSIONE FROM SOLVERSION WHERE MODULO='DB'").Rows(0)(0).ToString
     End Function
 
     Private Function SettingsSaved() As Boolean
@@ -48,7 +48,7 @@ Public Class AvvioTests
         Start(Function() SettingsSaved() AndAlso Version() = "2560")
         Assert.Equal("2560", Version())
         Assert.Single(Backups)
-        Dim columns = TestDatabase.Query(Path.Combine(DataFolder, "prinevik.mdb"), "PRAGMA table_info(ORDINI)").Rows.Cast(Of DataRow).Select(Function(r) r("name").ToString)
+        Dim columns = TestDatabase.QueryFile(Path.Combine(DataFolder, "prinevik.mdb"), "PRAGMA table_info(ORDINI)").Rows.Cast(Of DataRow).Select(Function(r) r("name").ToString)
         Assert.Contains("RIFERIMENTO_DEST_MERCE", columns)
     End Sub
 
@@ -61,15 +61,15 @@ Public Class AvvioTests
         End Using
         Start(Function() SettingsSaved() AndAlso Backups.Length = 1)
         Assert.Equal("2560", Version())
-        Assert.Equal("A-1", TestDatabase.Query(Path.Combine(DataFolder, "prinevik.mdb"), "SELECT NUMERO FROM ORDINI").Rows(0)(0))
-        Assert.Equal("A-1", TestDatabase.Query(Backups(0), "SELECT NUMERO FROM ORDINI").Rows(0)(0))
+        Assert.Equal("A-1", TestDatabase.QueryFile(Path.Combine(DataFolder, "prinevik.mdb"), "SELECT NUMERO FROM ORDINI").Rows(0)(0))
+        Assert.Equal("A-1", TestDatabase.QueryFile(Backups(0), "SELECT NUMERO FROM ORDINI").Rows(0)(0))
     End Sub
 
     <Fact>
     Public Sub ASecondStartOfTheSameVersion_MakesNoBackupAndNoUpgrade()
         Start(Function() SettingsSaved() AndAlso Backups.Length = 1)
         File.Move(Backups(0), Path.Combine(DataFolder, "primo-avvio.bak"))
-        TestDatabase.Query(Path.Combine(DataFolder, "prinevik.mdb"), "UPDATE SOLVERSION SET VERSIONE='2550'")
+        TestDatabase.QueryFile(Path.Combine(DataFolder, "prinevik.mdb"), "UPDATE SOLVERSION SET VERSIONE='2550'")
         Start(Function() Backups.Length > 0, seconds:=12)
         Assert.Empty(Backups)
         Assert.Equal("2550", Version())

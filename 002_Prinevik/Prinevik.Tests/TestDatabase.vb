@@ -30,6 +30,20 @@ Public Class TestDatabase
         Query("INSERT INTO PROMO (PROMOID, DESCRIZIONE, PROMOMIN, PROMOMAX) VALUES (1, 'Natale', 5, 15), (2, 'Primavera', 2, 8)")
     End Sub
 
+    ''' <summary>An order of customer 01001 dated the given day, with two lines, as ordineForm saves it; returns its id.</summary>
+    Public Function Ordine(numero As String, data As Date, Optional inviato As Boolean = False) As Integer
+        Query("INSERT INTO ORDINI (COD_CF, RAG_SOC_CF, RAG_SOC_CF_INT, INDI_CF, CAP_CF, COMUNE_CF, PROVINCIA_CF, NUMERO, CONSEGNA, NOTEORDINE, INVIATO, " &
+              "DES_PAGA, DES_TIPO_PORTO, RAGSOC_VETT, EMAILCC, DATAORDINE, NUMDEST, DES_DEST_MERCE, INDI_DEST_MERCE, CAP_DEST_MERCE, COMUNE_DEST_MERCE, " &
+              "PROVINCIA_DEST_MERCE, RIFERIMENTO_DEST_MERCE, FLAG_IN_NOTA, NOTE_CONSEGNA) VALUES ('01001', 'Ferramenta Bianchi', 'S.n.c.', 'Via Roma 10', " &
+              "'20100', 'Milano', 'MI', @p0, @p1, 'Consegnare al mattino', @p2, 'Bonifico 30 gg', 'Franco', 'BRT', '', @p3, 1, 'Magazzino Bianchi', " &
+              "'Via Larga 3', '20090', 'Segrate', 'MI', 'Sig. Neri', 'NO', '')", numero, data.AddDays(7), inviato, data)
+        Dim id = CInt(Query("SELECT MAX(IDORDINE) FROM ORDINI").Rows(0)(0))
+        Query("INSERT INTO RIGHEORDINI (IDORDINE, CDART, DESCRIZIONE, UM, QTA, PREZZO, SC1, SC2, PREZZONETTO, IMPORTONETTO, PROMO, POS, DESCRPROMO, PESO, GIACENZA, COMPOSTO, NOTE_ARTICOLO) VALUES " &
+              "(@p0, 'VITE10', 'Vite zincata 10 mm', 'PZ', 20, 0.25, 0.5, 0, 0.13, 2.5, 0, 1, '', 0.01, 500, 0, ''), " &
+              "(@p0, 'TASS08', 'Tassello nylon 8 mm', 'PZ', 5, 0.12, 0.5, 0, 0.06, 0.3, 1, 2, 'Natale', 0.005, 50, 0, '')", id)
+        Return id
+    End Function
+
     Public ReadOnly Property FilePath As String
         Get
             Return Path.Combine(Folder, "prinevik.mdb")
@@ -37,7 +51,7 @@ Public Class TestDatabase
     End Property
 
     ''' <summary>Runs SQL straight on the file, outside the program.</summary>
-    Public Shared Function Query(file As String, sql As String, ParamArray values As Object()) As DataTable
+    Public Shared Function QueryFile(file As String, sql As String, ParamArray values As Object()) As DataTable
         Using connection As New SqliteConnection("Data Source=" & file & ";Version=3"), command As New SqliteCommand(sql, connection)
             connection.Open()
             For i = 0 To values.Length - 1
@@ -50,7 +64,7 @@ Public Class TestDatabase
     End Function
 
     Public Function Query(sql As String, ParamArray values As Object()) As DataTable
-        Return Query(FilePath, sql, values)
+        Return QueryFile(FilePath, sql, values)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,4 +1,5 @@
+' The order as printed and attached to the e-mails: header, customer, destination, notes and lines
+' of a StampaOrdineInfo, which CreaOrdinePDF binds to BindingSource1.
 Public Class OrdineReport
-    Inherits DevExpress.XtraReports.UI.XtraReport
-    Public BindingSource1 As New BindingSource
+
 End Class

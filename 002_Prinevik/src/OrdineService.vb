@@ -599,7 +599,7 @@ Public Class OrdineService
 		report.CreateDocument(True)
 
 		Dim preview As New PrintPreviewRibbonFormEx
-		preview.Text = String.Format("Anteprima ordine {0}-{1}", objOrdine.Cliente, objOrdine.Numero)
+		preview.Text = String.Format("Anteprima ordine {0}-{1}", objOrdine.Cliente.RAG_SOC_CF, objOrdine.Numero)
 		preview.PrintingSystem = report.PrintingSystem
 		preview.MdiParent = mdiParent
 		preview.Show()
