@@ -21,15 +21,7 @@ Partial Public Class ordineForm
 
         ' - - - - - - - - - - - - - - - - - - - - -
         ' stile condizionale griglia
-        Dim fc As New DevExpress.XtraGrid.StyleFormatCondition()
-        fc.ApplyToRow = True
-        fc.Appearance.BackColor = Color.Red
-        fc.Appearance.Options.UseBackColor = True
-        fc.Appearance.Options.HighPriority = True
-        fc.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
-        ' Whole rows turn red when the ordered quantity exceeds stock, except composite items.
-        fc.Expression = "Qta > Giacenza AND Composto=0"
-        Me.GridView1.FormatConditions.Add(fc)
+        ColoraGiacenza(Me.GridView1)
 
 
         ' The lookups stay disabled with a loading text until their background load completes and
@@ -95,52 +87,7 @@ Partial Public Class ordineForm
 
 
     Private Sub lkpListino_EditValueChanged(sender As Object, e As System.EventArgs) Handles lkpListino.EditValueChanged
-        ' Clearing the lookup returns early, so the previous article details stay on screen.
-        If Me.lkpListino.EditValue Is Nothing Then Exit Sub
-        Dim dtArticolo As New DataTable("listino")
-        Dim conString As String = My.Settings.prinevikConnectionString
-        Dim pSearch As New OleDbParameter
-
-        With pSearch
-            .DbType = DbType.String
-            .Value = Me.lkpListino.EditValue.ToString()
-        End With
-
-        Using DbConn As New OleDbConnection(conString)
-            Dim cmdArticolo As New OleDbCommand("SELECT * FROM LISTINO WHERE CDART=?", DbConn)
-            cmdArticolo.Parameters.Add(pSearch)
-
-            DbConn.Open()
-
-            Dim reader As OleDbDataReader = cmdArticolo.ExecuteReader()
-
-            While reader.Read()
-                lblDescrizione.Text = reader("DESCRIZIONE").ToString()
-                txtUM.Text = reader("UM").ToString()
-                txtPrezzo.Text = reader("PREZZO").ToString()
-                lblGiacenza.Text = reader("GIACENZA2").ToString() & " (" & CDate(reader("DATA")).ToString("dd/MM/yy") & ")"
-                ' Stock is flagged when its date is more than 7 days old. Example: data on the 1st
-                ' gives the 8th, which is before today the 9th, so it is flagged. Exactly 7 days
-                ' old is not flagged.
-                If DateAdd(DateInterval.Day, 7, CDate(reader("DATA"))) < Now.Date Then
-                    Giacenza.Image = My.Resources.messagebox_warning16x16
-                    Giacenza.OptionsToolTip.ToolTip = String.Format("Attenzione, giacenza non aggiornata da oltre {0} giorni", 7)
-                Else
-                    Giacenza.Image = Nothing
-                    Giacenza.OptionsToolTip.ToolTip = String.Empty
-                End If
-                lblPromo.Text = reader("DESCRPROMO").ToString()
-                ' A null QTAMIN defaults the quantity to 1, and the add check skips the multiple
-                ' test because QtaMinima has no value.
-                If IsDBNull(reader("QTAMIN")) Then
-                    txtQta.Text = "1"
-                Else
-                    txtQta.Text = reader("QTAMIN").ToString()
-                End If
-
-            End While
-            reader.Close()
-        End Using
+        MostraArticolo(lkpListino, lblDescrizione, txtUM, txtPrezzo, txtQta, lblGiacenza, lblPromo, Giacenza)
     End Sub
 
     Private Sub lkpListino_QueryPopUp(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles lkpListino.QueryPopUp
@@ -152,55 +99,8 @@ Partial Public Class ordineForm
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
-        If Me.lkpListino.EditValue Is Nothing Then Exit Sub
-
-        If String.IsNullOrEmpty(lblDescrizione.Text) Then
-            ShowMessage("Seleziona un articolo.", MessageBoxIcon.Information, MessageBoxButtons.OK)
-            lkpListino.ShowPopup()
-            lkpListino.Focus()
-            Exit Sub
-        End If
-
-        ' qta minima = 1
-        If CInt(txtQta.EditValue) < 1 Then
-            ShowMessage("Non è possibile inserire quantità minori di 1", MessageBoxIcon.Warning, MessageBoxButtons.OK)
-            Exit Sub
-        End If
-        _changed = True
-
-        Dim Cdart As String = Me.lkpListino.EditValue.ToString()
-        Dim ART As ArticoloInfo = OrdineService.GetArticolo(Cdart)
-        Dim qta As Integer = CInt(txtQta.EditValue)
-
-        'verifico quantita minima
-        If If(ART.QtaMinima.HasValue, qta Mod ART.QtaMinima > 0, False) Then
-            ShowMessage("QUANTITÀ ERRATA! L'articolo " & Cdart & " scelto prevede una quantità minima da ordinare.(Bisogna inserire multipli di " & ART.QtaMinima.Value.ToString & " !)", MessageBoxIcon.Exclamation, MessageBoxButtons.OK)
-            Exit Sub
-        End If
-
-        Dim riga As New RigaInfo
-
-        With riga
-            .CdArt = ART.Cdart
-            .Um = ART.Um
-            .Descrizione = ART.Descrizione
-            .Sconto1 = CDec(txtSconto1.EditValue)
-            .Sconto2 = CDec(txtSconto2.EditValue)
-            .Prezzo = CDec(txtPrezzo.EditValue)
-            .Qta = CInt(txtQta.EditValue)
-            If Not String.IsNullOrEmpty(ART.DescrPromo) Then
-                .DescrPromo = ART.DescrPromo
-            End If
-            ' If PROMO does not parse, TryParse leaves Promo at 0.
-            Int32.TryParse(lkpListino.GetColumnValue("PROMO").ToString(), riga.Promo)
-            .Peso = ART.Peso
-            .Giacenza = ART.Giacenza
-            ' A row counts as composite when Giacenza2 contains "composto". Composite rows are
-            ' never painted red by the stock condition set in Load.
-            .Composto = ART.Giacenza2.Contains("composto")
-            .QtaMinima = ART.QtaMinima
-            .Note_Articolo = ""
-        End With
+        Dim riga As RigaInfo = NuovaRiga(lkpListino, lblDescrizione, txtQta, txtPrezzo, txtSconto1, txtSconto2, _changed)
+        If riga Is Nothing Then Exit Sub
 
         righe.Add(riga)
         Me.gcOrdine.RefreshDataSource()
@@ -227,28 +127,7 @@ Partial Public Class ordineForm
     Private Sub GridView1_CellValueChanged(sender As System.Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged
         _changed = True
 
-        If e.Column.FieldName <> "Qta" Then Exit Sub
-        ' verifico che la cella cui sto lavorando sia la QTA
-        Dim newValue As Integer = CInt(e.Value.ToString)
-
-        ' qta minima = 1
-        If newValue < 1 Then
-            ShowMessage("Non è possibile inserire quantità minori di 1", MessageBoxIcon.Warning, MessageBoxButtons.OK)
-            ' Writes back the positive value, e.g. -6 becomes 6. SetRowCellValue raises
-            ' CellValueChanged again, so the new value goes through the checks below.
-            Me.GridView1.SetRowCellValue(e.RowHandle, Me.GridView1.Columns("Qta"), Math.Abs(newValue).ToString)
-            Exit Sub
-        End If
-
-        ' verifico quantita minima
-        Dim Cdart As String = Me.GridView1.GetRowCellValue(e.RowHandle, Me.GridView1.Columns("CdArt")).ToString
-        Dim ART As ArticoloInfo = OrdineService.GetArticolo(Cdart)
-        If If(ART.QtaMinima.HasValue, newValue Mod ART.QtaMinima > 0, False) Then
-            ShowMessage("QUANTITÀ ERRATA! L'articolo " & Cdart & " prevede una quantità minima da ordinare.(Bisogna inserire multipli di " & ART.QtaMinima.Value.ToString & " !)", MessageBoxIcon.Warning, MessageBoxButtons.OK)
-            ' Resets the cell to the minimum itself, which is always a valid multiple.
-            Me.GridView1.SetRowCellValue(e.RowHandle, Me.GridView1.Columns("Qta"), ART.QtaMinima.Value.ToString)
-            Exit Sub
-        End If
+        VerificaQuantitaRiga(GridView1, e)
     End Sub
 
     Private Sub gridview1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyDown
@@ -266,28 +145,7 @@ Partial Public Class ordineForm
     End Sub
 
     Private Sub btnExtra10_Click(sender As System.Object, e As System.EventArgs) Handles btnExtra10.Click
-        ' verifica presenza promo selezionata
-        If lkpPromo.EditValue Is Nothing Then
-            ShowMessage("Seleziona una promozione", MessageBoxIcon.Information, MessageBoxButtons.OK)
-            Exit Sub
-        End If
-
-        ' txtScExtra holds a fraction and PROMOMIN/PROMOMAX hold percentages. Example: 0.12
-        ' becomes 12 and passes a 10 to 15 range. Both bounds are allowed.
-        If Convert.ToDecimal(txtScExtra.EditValue) * 100 < Convert.ToDecimal(lkpPromo.GetColumnValue("PROMOMIN").ToString()) OrElse Convert.ToDecimal(txtScExtra.EditValue) * 100 > Convert.ToDecimal(lkpPromo.GetColumnValue("PROMOMAX").ToString()) Then
-            ShowMessage($"Lo sconto consentito per la promozione {lkpPromo.Text} va da un minimo del {Convert.ToDecimal(lkpPromo.GetColumnValue("PROMOMIN")).ToString("#.00")}% ad un massimo del {Convert.ToDecimal(lkpPromo.GetColumnValue("PROMOMAX")).ToString("#.00")}%.", MessageBoxIcon.Information, MessageBoxButtons.OK)
-            Exit Sub
-        End If
-
-        ' applico sconto 
-        For Each riga As RigaInfo In righe
-            ' Only rows whose Promo matches the selected promotion get the extra discount. Other
-            ' rows keep their Sconto2.
-            If riga.Promo = Convert.ToInt32(lkpPromo.EditValue) Then
-                riga.Sconto2 = CDec(txtScExtra.EditValue)
-            End If
-        Next
-        gcOrdine.RefreshDataSource()
+        If ApplicaScontoPromo(lkpPromo, txtScExtra, righe) Then gcOrdine.RefreshDataSource()
     End Sub
 
     Private Sub btnExtra5_Click(sender As System.Object, e As System.EventArgs) Handles btnExtra5.Click

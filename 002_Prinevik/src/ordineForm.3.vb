@@ -8,12 +8,7 @@ Partial Public Class ordineForm
 #Region " Methods"
 
     Private Sub bwArticoli_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwArticoli.RunWorkerCompleted
-        ' The article lookup stays disabled until the background load delivers its data.
-        lkpListino.Properties.DataSource = e.Result
-        lkpListino.Properties.DisplayMember = "CDART"
-        lkpListino.Properties.ValueMember = "CDART"
-        lkpListino.Properties.NullText = "[Seleziona il codice articolo]"
-        lkpListino.Enabled = True
+        MostraListino(lkpListino, e.Result)
     End Sub
     
     ''' <summary>
@@ -24,27 +19,12 @@ Partial Public Class ordineForm
     End Sub
 
     Private Sub bwPromo_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwPromo.RunWorkerCompleted
-        lkpPromo.Properties.DataSource = e.Result
-        lkpPromo.Properties.DisplayMember = "DESCRIZIONE"
-        lkpPromo.Properties.ValueMember = "PROMOID"
-        lkpPromo.Properties.NullText = "[Seleziona promo]"
-
-        lkpPromo.Enabled = True
+        MostraPromo(lkpPromo, e.Result)
     End Sub
 
   
     Private Sub Pulisci()
-        lblDescrizione.Text = String.Empty
-        lblGiacenza.Text = String.Empty
-        lblPromo.Text = String.Empty
-        txtUM.Reset()
-        txtPrezzo.EditValue = 0D
-        ' The first discount starts at 0.5, not 0.
-        txtSconto1.EditValue = 0.5D
-        txtSconto2.EditValue = 0D
-        txtScExtra.EditValue = 0D
-
-
+        PulisciArticolo(lblDescrizione, lblGiacenza, lblPromo, txtUM, txtPrezzo, txtSconto1, txtSconto2, txtScExtra)
     End Sub
 
     Private Function Salva() As Boolean
@@ -178,56 +158,7 @@ Partial Public Class ordineForm
                 ' insert would pick up a different id.
                 idOrdine = CType(New OleDb.OleDbCommand("SELECT @@IDENTITY", conn).ExecuteScalar(), Integer)
 
-                ' The 17 parameters are bound by position and must follow this column list.
-                Dim cmd2 As OleDb.OleDbCommand = New OleDb.OleDbCommand("INSERT INTO RIGHEORDINI (IDORDINE,CDART,DESCRIZIONE,UM,QTA,PREZZO,SC1,SC2,PREZZONETTO,IMPORTONETTO,PROMO,POS,DESCRPROMO,PESO,GIACENZA,COMPOSTO,NOTE_ARTICOLO) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", conn)
-                ' One parameter set is built once and reused for every line; only the values
-                ' change inside the loop.
-                Dim riparam(16) As System.Data.OleDb.OleDbParameter
-                riparam(0) = New OleDb.OleDbParameter
-                riparam(1) = New OleDb.OleDbParameter
-                riparam(2) = New OleDb.OleDbParameter
-                riparam(3) = New OleDb.OleDbParameter
-                riparam(4) = New OleDb.OleDbParameter
-                ' Money and weight columns are sent as Double, with scale 2. The discounts SC1 and
-                ' SC2 use scale 4.
-                riparam(5) = New OleDb.OleDbParameter("PREZZO", OleDb.OleDbType.Double, 0, ParameterDirection.Input, False, CType(18, Byte), CType(2, Byte), "PREZZO", DataRowVersion.Current, Nothing)
-                riparam(6) = New OleDb.OleDbParameter("SC1", OleDb.OleDbType.Double, 0, ParameterDirection.Input, False, CType(18, Byte), CType(4, Byte), "SC1", DataRowVersion.Current, Nothing)
-                riparam(7) = New OleDb.OleDbParameter("SC2", OleDb.OleDbType.Double, 0, ParameterDirection.Input, False, CType(18, Byte), CType(4, Byte), "SC2", DataRowVersion.Current, Nothing)
-                riparam(8) = New OleDb.OleDbParameter("PREZZONETTO", OleDb.OleDbType.Double, 0, ParameterDirection.Input, False, CType(18, Byte), CType(2, Byte), "PREZZONETTO", DataRowVersion.Current, Nothing)
-                riparam(9) = New OleDb.OleDbParameter("IMPORTONETTO", OleDb.OleDbType.Double, 0, ParameterDirection.Input, False, CType(18, Byte), CType(2, Byte), "IMPORTONETTO", DataRowVersion.Current, Nothing)
-                riparam(10) = New OleDb.OleDbParameter
-                riparam(11) = New OleDb.OleDbParameter
-                riparam(12) = New OleDb.OleDbParameter
-                riparam(13) = New OleDb.OleDbParameter("PESO", OleDb.OleDbType.Double, 0, ParameterDirection.Input, False, CType(18, Byte), CType(2, Byte), "PESO", DataRowVersion.Current, Nothing)
-                riparam(14) = New OleDb.OleDbParameter
-                riparam(15) = New OleDb.OleDbParameter
-                riparam(16) = New OleDb.OleDbParameter
-
-                cmd2.Parameters.AddRange(riparam)
-
-                Dim pos As Integer = 1
-                For Each current As RigaInfo In righe
-                    riparam(0).Value = idOrdine
-                    riparam(1).Value = current.CdArt
-                    riparam(2).Value = current.Descrizione
-                    riparam(3).Value = current.Um
-                    riparam(4).Value = current.Qta
-                    riparam(5).Value = current.Prezzo
-                    riparam(6).Value = current.Sconto1
-                    riparam(7).Value = current.Sconto2
-                    riparam(8).Value = current.PrezzoNetto
-                    riparam(9).Value = current.ImportoNetto
-                    riparam(10).Value = current.Promo
-                    riparam(11).Value = pos
-                    riparam(12).Value = current.DescrPromo
-                    riparam(13).Value = current.Peso
-                    riparam(14).Value = current.Giacenza
-                    riparam(15).Value = current.Composto
-                    riparam(16).Value = current.Note_Articolo
-
-                    cmd2.ExecuteNonQuery()
-                    pos += 1
-                Next
+                ScriviRighe(conn, idOrdine, righe)
                 'aggiorno
                 If Not txtEmailCC.Text.Length = 0 Then
                     Dim queryUpdate As New System.Text.StringBuilder
@@ -252,28 +183,7 @@ Partial Public Class ordineForm
                 conn.Close()
             End Using
 
-            ' The order is already stored at this point. Errors from sending or printing are only
-            ' shown, and Salva still returns True.
-            If MessageBox.Show("Vuoi inviare adesso l'ordine ?", "Domanda", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                Try
-                    Cursor = Cursors.WaitCursor
-                    OrdineService.InviaOrdine(idOrdine)
-                Catch ex As Exception
-                    Cursor = Cursors.Arrow
-                    MessageBox.Show("Operazione non conclusa correttamente." & vbCrLf & ex.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Finally
-                    ' Finally restores the cursor on both success and failure.
-                    Cursor = Cursors.Arrow
-                End Try
-            End If
-
-            If MessageBox.Show("Vuoi stampare l'ordine ?", "Domanda", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                Try
-                    OrdineService.StampaOrdinePdf(idOrdine, MdiParent)
-                Catch ex As Exception
-                    MessageBox.Show("Operazione non conclusa correttamente." & vbCrLf & ex.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                End Try
-            End If
+            ProponiInvioEStampa(Me, idOrdine)
 
             ' The unsaved-changes flag is cleared only after the full save has gone through.
             _changed = False
