@@ -50,6 +50,9 @@ Public Class AvvioTests
         Assert.Single(Backups)
         Dim columns = TestDatabase.QueryFile(Path.Combine(DataFolder, "prinevik.mdb"), "PRAGMA table_info(ORDINI)").Rows.Cast(Of DataRow).Select(Function(r) r("name").ToString)
         Assert.Contains("RIFERIMENTO_DEST_MERCE", columns)
+        ' the settings keep their defaults: the user type stays an agent's
+        Dim saved = XElement.Load(Directory.GetFiles(Path.Combine(_home, ".local"), "user.config", SearchOption.AllDirectories).Single)
+        Assert.DoesNotContain(saved.Descendants("setting"), Function(s) s.Attribute("name").Value = "TipoUtente" AndAlso s.Value.Trim <> "A")
     End Sub
 
     <Fact>
