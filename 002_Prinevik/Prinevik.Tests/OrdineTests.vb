@@ -47,7 +47,8 @@ Public Class OrdineTests
         Assert.Equal({20, 5}, ordine.Righe.Select(Function(r) r.Qta))
         Dim vite = ordine.Righe(0)
         Assert.Equal(0.25D, vite.Prezzo)
-        Assert.Equal(Decimal.Round(0.25D * 20 * (1 - vite.Sconto1) * (1 - vite.Sconto2), 2), vite.ImportoNetto)
+        Assert.Equal(0.5D, vite.Sconto1)
+        Assert.Equal(2.5D, vite.ImportoNetto)
         Assert.Equal(ordine.Righe.Sum(Function(r) r.ImportoNetto), ordine.Totale)
         Assert.True(_form.IsDisposed)
     End Sub

@@ -59,6 +59,7 @@ Namespace DevExpress.XtraEditors
 
         Protected ReadOnly _properties As RepositoryItemTextEdit
         Private _updating As Boolean
+        Private _value As Object
         Public Event EditValueChanged As EventHandler
 
         Public Sub New()
@@ -82,6 +83,8 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub ApplyProperties()
             [ReadOnly] = _properties.ReadOnly
             If _properties.MaxLength > 0 Then MaxLength = _properties.MaxLength
+            ' a value given before the mask is shown again in the mask's format
+            If _value IsNot Nothing AndAlso NumericMask Then SetTextOnly(FormatValue(_value))
             If _properties.Appearance.Options.UseTextOptions Then
                 TextAlign = If(_properties.Appearance.TextOptions.HAlignment = HorzAlignment.Far, HorizontalAlignment.Right,
                                If(_properties.Appearance.TextOptions.HAlignment = HorzAlignment.Center, HorizontalAlignment.Center, HorizontalAlignment.Left))
@@ -104,6 +107,7 @@ Namespace DevExpress.XtraEditors
                 Return If(_properties.Mask.EditMask.ToLower.StartsWith("p"), d / 100D, d)
             End Get
             Set(value As Object)
+                _value = value
                 SetText(FormatValue(value))
             End Set
         End Property
@@ -136,7 +140,9 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
-            If Not _updating Then OnTyped()
+            If _updating Then Return
+            _value = Nothing
+            OnTyped()
         End Sub
 
         Protected Overridable Sub OnTyped()
@@ -363,7 +369,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Sub OnTyped()
-            If Focused Then ShowPopup()
+            If Focused OrElse PopupOpen Then ShowPopup()
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)
@@ -392,6 +398,12 @@ Namespace DevExpress.XtraEditors
                 _grid.Rows.Add(columns.Select(Function(c) CObj(DataAccess.DisplayText(DataAccess.FieldValue(r, c.Key)))).ToArray)
             Next
             AddHandler _grid.CellClick, Sub(s, e) If e.RowIndex >= 0 Then Choose(e.RowIndex)
+            ' what is typed while the list has the focus goes on into the editor's text
+            AddHandler _grid.KeyPress, Sub(s, e)
+                                           If Char.IsControl(e.KeyChar) AndAlso e.KeyChar <> ControlChars.Back Then Return
+                                           e.Handled = True
+                                           Text = If(e.KeyChar = ControlChars.Back, Text.Substring(0, Math.Max(Text.Length - 1, 0)), Text & e.KeyChar)
+                                       End Sub
             AddHandler _grid.KeyDown, Sub(s, e)
                                           If e.KeyCode = Keys.Enter AndAlso _grid.CurrentRow IsNot Nothing Then Choose(_grid.CurrentRow.Index) : e.Handled = True
                                       End Sub

@@ -281,6 +281,15 @@ Namespace DevExpress.XtraPrinting.Preview
             Next
         End Sub
 
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            MyBase.OnLoad(e)
+            ' a Load handler may have made it an MDI child: shown again as one, maximized like the others
+            If IsMdiChild Then BeginInvoke(New MethodInvoker(Sub()
+                                                                  RecreateHandle()
+                                                                  WindowState = FormWindowState.Maximized
+                                                              End Sub))
+        End Sub
+
         Protected Overrides Sub OnShown(e As EventArgs)
             MyBase.OnShown(e)
             ShowPages()
