@@ -227,7 +227,9 @@ Namespace DevExpress.XtraPrinting
 
         Public Sub ShowPreview()
             If PrintingSystem.Pages.Count = 0 Then CreateDocument()
-            PrintingSystem.PreviewFormEx.Show()
+            Dim preview = PrintingSystem.PreviewFormEx
+            preview.PrintingSystem = PrintingSystem
+            preview.ShowLoaded()
         End Sub
 
         Public Sub Print()
@@ -281,18 +283,18 @@ Namespace DevExpress.XtraPrinting.Preview
             Next
         End Sub
 
-        Protected Overrides Sub OnLoad(e As EventArgs)
-            MyBase.OnLoad(e)
-            ' a Load handler may have made it an MDI child: shown again as one, maximized like the others
-            If IsMdiChild Then BeginInvoke(New MethodInvoker(Sub()
-                                                                  RecreateHandle()
-                                                                  WindowState = FormWindowState.Maximized
-                                                              End Sub))
+        Private _loaded As Boolean
+
+        ''' <summary>Raises Load before the form is shown, so that a Load handler can still make it an MDI child.</summary>
+        Friend Sub ShowLoaded()
+            If Not _loaded Then OnLoad(EventArgs.Empty)
+            Show()
         End Sub
 
-        Protected Overrides Sub OnShown(e As EventArgs)
-            MyBase.OnShown(e)
-            ShowPages()
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If _loaded Then Return
+            _loaded = True
+            MyBase.OnLoad(e)
         End Sub
     End Class
 
