@@ -4,9 +4,10 @@ Public Class ClientiTests
     Private ReadOnly _db As New TestDatabase
 
     <Fact>
-    Public Sub TheList_ShowsTheCustomers_WithTheCompanyNameJoined()
+    Public Sub TheList_ShowsTheCustomers_WithTheCompanyNameJoined_AndPreviewsThemInTheMainWindow()
         _db.Query("INSERT INTO CLIENTI (COD_CF, RAG_SOC_CF, RAG_SOC_CF_INT) VALUES ('02', 'Verdi', 'S.r.l.'), ('01', 'Bianchi', NULL)")
-        Using form As New clientiForm
+        Using main As New Form With {.IsMdiContainer = True}, form As New clientiForm With {.MdiParent = main}
+            main.Show()
             form.Show()
             Application.DoEvents()
             Assert.Equal(2, form.GridView1.RowCount)
@@ -15,6 +16,9 @@ Public Class ClientiTests
             form.CardToolStripMenuItem.PerformClick()
             Assert.Same(form.CardView1, form.gcClienti.MainView)
             Assert.Equal(2, form.CardView1.RowCount)
+            form.ToolStripButton3.PerformClick()
+            Application.DoEvents()
+            Assert.True(main.MdiChildren.Single(Function(f) f.Text = "Stampa clienti").Visible)
         End Using
     End Sub
 
