@@ -201,9 +201,8 @@ Namespace DevExpress.XtraBars
         End Property
 
         Friend Overrides Function CreateControl(images As ImageCollection, largeImages As ImageCollection) As Control
-            Dim button As New Button With {.AutoSize = True, .Image = If(largeImages?.ImageAt(LargeImageIndex), images?.ImageAt(ImageIndex)),
-                                           .TextImageRelation = TextImageRelation.ImageAboveText, .FlatStyle = FlatStyle.Flat}
-            button.FlatAppearance.BorderSize = 0
+            ' the item's button, whose own click does nothing (PerformClick below)
+            Dim button = MyBase.CreateControl(images, largeImages)
             Dim menu As New ContextMenuStrip
             AddHandler button.Click, Sub()
                                            menu.Items.Clear()

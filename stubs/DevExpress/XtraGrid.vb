@@ -123,8 +123,7 @@ Namespace DevExpress.XtraGrid
         ''' <summary>Prints the main view's rows through the system's print dialog.</summary>
         Public Sub Print()
             Using link As New XtraPrinting.PrintableComponentLink With {.Component = Me}
-                link.CreateDocument()
-                link.PrintingSystem.Print()
+                link.Print()
             End Using
         End Sub
 

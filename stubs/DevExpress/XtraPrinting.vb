@@ -212,14 +212,14 @@ Namespace DevExpress.XtraPrinting
             If view IsNot Nothing Then
                 Dim columns = view.VisibleColumns
                 Dim widths = columns.Select(Function(c) CSng(Math.Max(c.Width, 20))).ToList
-                Using bold As New Font(SystemFonts.DefaultFont.FontFamily, 8, FontStyle.Bold), plain As New Font(SystemFonts.DefaultFont.FontFamily, 8)
-                    builder.AddRow(columns.Select(Function(c) c.Caption).ToList, widths, New Font(bold, bold.Style))
-                    For handle = 0 To view.RowCount - 1
-                        Dim h = handle
-                        builder.AddRow(columns.Select(Function(c) view.CellText(h, c)).ToList, widths, New Font(plain, plain.Style))
-                    Next
-                    builder.AddRow(columns.Select(Function(c) String.Join(" ", c.Summary.Select(Function(s) s.Text(view.Rows)))).ToList, widths, New Font(bold, bold.Style))
-                End Using
+                ' the pages keep these fonts
+                Dim bold As New Font(SystemFonts.DefaultFont.FontFamily, 8, FontStyle.Bold), plain As New Font(SystemFonts.DefaultFont.FontFamily, 8)
+                builder.AddRow(columns.Select(Function(c) c.Caption).ToList, widths, bold)
+                For handle = 0 To view.RowCount - 1
+                    Dim h = handle
+                    builder.AddRow(columns.Select(Function(c) view.CellText(h, c)).ToList, widths, plain)
+                Next
+                builder.AddRow(columns.Select(Function(c) String.Join(" ", c.Summary.Select(Function(s) s.Text(view.Rows)))).ToList, widths, bold)
             End If
             If builder.Pages.Count = 0 Then builder.Reserve(0)
             PrintingSystem.Pages = builder.Pages
@@ -287,7 +287,7 @@ Namespace DevExpress.XtraPrinting.Preview
 
         ''' <summary>Raises Load before the form is shown, so that a Load handler can still make it an MDI child.</summary>
         Friend Sub ShowLoaded()
-            If Not _loaded Then OnLoad(EventArgs.Empty)
+            OnLoad(EventArgs.Empty)
             Show()
         End Sub
 

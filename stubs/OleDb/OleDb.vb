@@ -166,7 +166,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteScalar() As Object
-            Using cmd = Statements().Single
+            Using cmd = Command()
                 Return Run(Function() cmd.ExecuteScalar())
             End Using
         End Function
@@ -176,7 +176,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader(behavior As CommandBehavior) As OleDbDataReader
-            Dim cmd = Statements().Single
+            Dim cmd = Command()
             Return New OleDbDataReader(Run(Function() cmd.ExecuteReader(behavior)))
         End Function
 
