@@ -9,7 +9,7 @@ Imports PrilavelUtil2.MsgBoxManager
 ''' </summary>
 Friend Module RigheOrdine
 
-    Sub ColoraGiacenza(view As DevExpress.XtraGrid.Views.Grid.GridView)
+    Public Sub ColoraGiacenza(view As DevExpress.XtraGrid.Views.Grid.GridView)
         Dim fc As New DevExpress.XtraGrid.StyleFormatCondition()
         fc.ApplyToRow = True
         fc.Appearance.BackColor = Color.Red
@@ -21,7 +21,7 @@ Friend Module RigheOrdine
         view.FormatConditions.Add(fc)
     End Sub
 
-    Sub MostraListino(lkpListino As LookUpEdit, listino As Object)
+    Public Sub MostraListino(lkpListino As LookUpEdit, listino As Object)
         ' The article lookup stays disabled until the background load delivers its data.
         lkpListino.Properties.DataSource = listino
         lkpListino.Properties.DisplayMember = "CDART"
@@ -30,7 +30,7 @@ Friend Module RigheOrdine
         lkpListino.Enabled = True
     End Sub
 
-    Sub MostraPromo(lkpPromo As LookUpEdit, promo As Object)
+    Public Sub MostraPromo(lkpPromo As LookUpEdit, promo As Object)
         lkpPromo.Properties.DataSource = promo
         lkpPromo.Properties.DisplayMember = "DESCRIZIONE"
         lkpPromo.Properties.ValueMember = "PROMOID"
@@ -39,7 +39,7 @@ Friend Module RigheOrdine
         lkpPromo.Enabled = True
     End Sub
 
-    Sub PulisciArticolo(lblDescrizione As LabelControl, lblGiacenza As LabelControl, lblPromo As LabelControl, txtUM As TextEdit,
+    Public Sub PulisciArticolo(lblDescrizione As LabelControl, lblGiacenza As LabelControl, lblPromo As LabelControl, txtUM As TextEdit,
                         txtPrezzo As TextEdit, txtSconto1 As TextEdit, txtSconto2 As TextEdit, txtScExtra As TextEdit)
         lblDescrizione.Text = String.Empty
         lblGiacenza.Text = String.Empty
@@ -52,7 +52,7 @@ Friend Module RigheOrdine
         txtScExtra.EditValue = 0D
     End Sub
 
-    Sub MostraArticolo(lkpListino As LookUpEdit, lblDescrizione As LabelControl, txtUM As TextEdit, txtPrezzo As TextEdit, txtQta As TextEdit,
+    Public Sub MostraArticolo(lkpListino As LookUpEdit, lblDescrizione As LabelControl, txtUM As TextEdit, txtPrezzo As TextEdit, txtQta As TextEdit,
                        lblGiacenza As LabelControl, lblPromo As LabelControl, giacenza As DevExpress.XtraLayout.LayoutControlItem)
         ' Clearing the lookup returns early, so the previous article details stay on screen.
         If lkpListino.EditValue Is Nothing Then Exit Sub
@@ -106,7 +106,7 @@ Friend Module RigheOrdine
     ''' The line for the chosen article, quantity, price and discounts; Nothing, after telling the user,
     ''' when a check refuses it.
     ''' </summary>
-    Function NuovaRiga(lkpListino As LookUpEdit, lblDescrizione As LabelControl, txtQta As TextEdit, txtPrezzo As TextEdit,
+    Public Function NuovaRiga(lkpListino As LookUpEdit, lblDescrizione As LabelControl, txtQta As TextEdit, txtPrezzo As TextEdit,
                        txtSconto1 As TextEdit, txtSconto2 As TextEdit, ByRef changed As Boolean) As RigaInfo
         If lkpListino.EditValue Is Nothing Then Return Nothing
 
@@ -160,7 +160,7 @@ Friend Module RigheOrdine
         Return riga
     End Function
 
-    Sub VerificaQuantitaRiga(view As DevExpress.XtraGrid.Views.Grid.GridView, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Public Sub VerificaQuantitaRiga(view As DevExpress.XtraGrid.Views.Grid.GridView, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
 
         If e.Column.FieldName <> "Qta" Then Exit Sub
         ' verifico che la cella cui sto lavorando sia la QTA
@@ -190,7 +190,7 @@ Friend Module RigheOrdine
     ''' Gives the lines of the chosen promotion its extra discount; False, after telling the user, when
     ''' no promotion is chosen or the discount is outside its range.
     ''' </summary>
-    Function ApplicaScontoPromo(lkpPromo As LookUpEdit, txtScExtra As TextEdit, righe As List(Of RigaInfo)) As Boolean
+    Public Function ApplicaScontoPromo(lkpPromo As LookUpEdit, txtScExtra As TextEdit, righe As List(Of RigaInfo)) As Boolean
         ' verifica presenza promo selezionata
         If lkpPromo.EditValue Is Nothing Then
             ShowMessage("Seleziona una promozione", MessageBoxIcon.Information, MessageBoxButtons.OK)
@@ -215,7 +215,7 @@ Friend Module RigheOrdine
         Return True
     End Function
 
-    Sub ScriviRighe(conn As OleDbConnection, idOrdine As Integer, righe As List(Of RigaInfo))
+    Public Sub ScriviRighe(conn As OleDbConnection, idOrdine As Integer, righe As List(Of RigaInfo))
         ' The 17 parameters are bound by position and must follow this column list.
         Dim cmd2 As OleDb.OleDbCommand = New OleDb.OleDbCommand("INSERT INTO RIGHEORDINI (IDORDINE,CDART,DESCRIZIONE,UM,QTA,PREZZO,SC1,SC2,PREZZONETTO,IMPORTONETTO,PROMO,POS,DESCRPROMO,PESO,GIACENZA,COMPOSTO,NOTE_ARTICOLO) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", conn)
         ' One parameter set is built once and reused for every line; only the values
@@ -268,7 +268,7 @@ Friend Module RigheOrdine
         Next
     End Sub
 
-    Sub ProponiInvioEStampa(form As Form, idOrdine As Integer)
+    Public Sub ProponiInvioEStampa(form As Form, idOrdine As Integer)
         ' The order is already stored at this point. Errors from sending or printing are only
         ' shown, and Salva still returns True.
         If MessageBox.Show("Vuoi inviare adesso l'ordine ?", "Domanda", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then

@@ -1,6 +1,6 @@
 Public Class TemplateForm20
     ''' <summary>
-    ''' Set True by any watched change; nothing in this class resets it.
+    ''' Set True by any watched change; setting HasChanged resets it.
     ''' </summary>
     Protected j As Boolean = False
 

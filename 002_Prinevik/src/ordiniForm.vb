@@ -133,8 +133,8 @@ Public Class ordiniForm
                     ' segna l'ordine come inviato
                     Me.GridView1.SetRowCellValue(Me.GridView1.FocusedRowHandle, "INVIATO", True)
                     OrdineService.ImpostaComeInviato(idOrdine)
-                Else
-                    ShowMessage(msgToShow.ProcFail)
+
+                    ShowMessage(msgToShow.ProcOK)
                 End If
             End If
         Catch ex As Exception

@@ -68,11 +68,14 @@ Public Class sincroForm
             cmd.Parameters.AddWithValue("COD_CF", "-1")
             cmd.ExecuteNonQuery()
             Scrivi(conn, "CLIENTI", clienti)
-            Call New OleDbCommand("DELETE * FROM LISTINO", conn).ExecuteNonQuery()
+            Dim cmdListino As New OleDbCommand("DELETE * FROM LISTINO", conn)
+            cmdListino.ExecuteNonQuery()
             Scrivi(conn, "LISTINO", articoli)
-            Call New OleDbCommand("DELETE * FROM PROMO", conn).ExecuteNonQuery()
+            Dim cmdPromo As New OleDbCommand("DELETE * FROM PROMO", conn)
+            cmdPromo.ExecuteNonQuery()
             Scrivi(conn, "PROMO", promo)
-            Call New OleDbCommand("DELETE * FROM DESTINAZIONI", conn).ExecuteNonQuery()
+            Dim cmdDestinazioni As New OleDbCommand("DELETE * FROM DESTINAZIONI", conn)
+            cmdDestinazioni.ExecuteNonQuery()
             Scrivi(conn, "DESTINAZIONI", destinazioni)
         End Using
         bwSincro.ReportProgress(6, "Dati salvati nel database locale.")
@@ -84,7 +87,8 @@ Public Class sincroForm
     Private Shared Sub Scrivi(ByVal conn As OleDbConnection, ByVal tabella As String, ByVal dati As DataTable)
         Dim locale As New DataTable
         Dim cmdColonne As New OleDbCommand("SELECT * FROM " & tabella & " WHERE 1=0", conn)
-        Call New OleDbDataAdapter(cmdColonne).Fill(locale)
+        Dim daColonne As New OleDbDataAdapter(cmdColonne)
+        daColonne.Fill(locale)
         Dim colonne = dati.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).Where(Function(c) locale.Columns.Contains(c)).ToList
 
         Dim cmd As New OleDbCommand(String.Format("INSERT INTO {0} ({1}) VALUES ({2})", tabella, String.Join(",", colonne), String.Join(",", colonne.Select(Function(c) "?"))), conn)
