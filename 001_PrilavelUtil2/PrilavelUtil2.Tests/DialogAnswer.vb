@@ -24,7 +24,7 @@ Public Class DialogAnswer
             Dim click = _clicks(Math.Min(Captions.Count, _clicks.Length - 1))
             Captions.Add(f.Text)
             Dim messageField = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Texts.Add(If(messageField IsNot Nothing, CStr(messageField.GetValue(f)), String.Join(vbLf, Descendants(f).OfType(Of Label).Select(Function(l) l.Text))))
+            Texts.Add(If(messageField IsNot Nothing, CStr(messageField.GetValue(f)), String.Join(vbLf, Descendants(f).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is TextBoxBase AndAlso c.Visible).Select(Function(c) c.Text))))
             Dim all = Descendants(f).OfType(Of Button).ToList
             Buttons = all.Select(Function(b) b.Text).ToList
             all.First(Function(b) b.Text = click).PerformClick()

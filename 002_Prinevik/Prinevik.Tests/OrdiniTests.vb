@@ -1,11 +1,12 @@
 ''' <summary>Elenco ordini (ordiniForm) and Modifica ordine (EditOrdineForm).</summary>
 Public Class OrdiniTests
-    Implements IDisposable
+    Implements IClassFixture(Of ServerFixture), IDisposable
 
     Private ReadOnly _db As New TestDatabase
     Private ReadOnly _oggi, _treMesi, _dueAnni As Integer
 
-    Public Sub New()
+    Public Sub New(server As ServerFixture)
+        server.Point()
         _db.Catalogo()
         Utente("A", "agente1", "segreta1")
         _dueAnni = _db.Ordine("V-1", Today.AddYears(-2))
@@ -24,7 +25,8 @@ Public Class OrdiniTests
             Application.DoEvents()
             Assert.Empty(probe.Texts)
             Assert.Equal({"V-3", "V-2"}, Numeri(form))
-            Assert.Equal(2, form.GridView2.RowCount)
+            form.GridView1.FocusedRowHandle = 1
+            Assert.Equal({_treMesi, _treMesi}, Enumerable.Range(0, form.GridView2.RowCount).Select(Function(i) CInt(form.GridView2.GetRowCellValue(i, "IDORDINE"))))
             form.bci1Mese.PerformClick()
             Assert.Equal({"V-3"}, Numeri(form))
             form.bciTutto.PerformClick()
@@ -56,6 +58,39 @@ Public Class OrdiniTests
         Assert.Equal({"VITE10", "TASS08", "KIT01"}, ordine.Righe.Select(Function(r) r.CdArt))
         Assert.Equal({30, 5, 2}, ordine.Righe.Select(Function(r) r.Qta))
         Assert.Equal("V-3", ordine.Numero)
+    End Sub
+
+    <Fact>
+    Public Sub Invia_SendsTheFocusedOrder_MarksItSentAndSaysSo_AWrongPasswordShowsOnlyTheRefusal()
+        Using form As New ordiniForm
+            form.Show()
+            Application.DoEvents()
+            Utente("A", "agente1", "sbagliata")
+            Using answer As New DialogAnswer("OK")
+                form.bbiInvia.PerformClick()
+                Assert.Contains("Autenticazione fallita", answer.Texts.Single)
+            End Using
+            Assert.False(OrdineService.GetOrdine(_oggi).Inviato)
+            Utente("A", "agente1", "segreta1")
+            Using answer As New DialogAnswer("OK")
+                form.bbiInvia.PerformClick()
+                Assert.Equal({"Procedura eseguita correttamente."}, answer.Texts)
+            End Using
+            Assert.True(CBool(form.GridView1.GetFocusedRowCellValue("INVIATO")))
+        End Using
+        Assert.True(OrdineService.GetOrdine(_oggi).Inviato)
+    End Sub
+
+    <Fact>
+    Public Sub Stampa_PreviewsTheFocusedOrderInTheMainWindow()
+        Using main As New Form With {.IsMdiContainer = True}, form As New ordiniForm With {.MdiParent = main}
+            main.Show()
+            form.Show()
+            Application.DoEvents()
+            form.GridView1.FocusedRowHandle = 1
+            form.bbiStampa.PerformClick()
+            Assert.Contains(main.MdiChildren, Function(f) f.Text = "Anteprima ordine Ferramenta Bianchi-V-2")
+        End Using
     End Sub
 
     <Fact>

@@ -264,7 +264,7 @@ Namespace DevExpress.XtraEditors
     Public Class DateEdit
         Inherits PopupBaseEdit
 
-        Private _value As Object
+        Private _value As Object, _calendar As MonthCalendar
 
         Public Shadows ReadOnly Property Properties As RepositoryItemDateEdit
             Get
@@ -303,18 +303,20 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Function CreatePopupContent() As Control
-            Dim calendar As New MonthCalendar With {.MaxSelectionCount = 1}
-            If _value IsNot Nothing Then calendar.SetDate(CDate(_value))
-            AddHandler calendar.DateSelected, Sub(s, e)
-                                                  EditValue = e.Start
-                                                  ClosePopup()
-                                              End Sub
-            Return calendar
+            ' at Mono's default 8.25 points the calendar leaves out its days' texts; at 8 it draws them
+            _calendar = New MonthCalendar With {.MaxSelectionCount = 1, .Font = New Font(Font.FontFamily, 8)}
+            If _value IsNot Nothing Then _calendar.SetDate(CDate(_value))
+            AddHandler _calendar.DateSelected, Sub(s, e)
+                                                   EditValue = e.Start
+                                                   ClosePopup()
+                                               End Sub
+            Return _calendar
         End Function
 
+        ''' <summary>The whole month the calendar shows.</summary>
         Protected Overrides ReadOnly Property PopupSize As Size
             Get
-                Return New Size(240, 180)
+                Return _calendar.Size
             End Get
         End Property
     End Class
@@ -517,7 +519,9 @@ Namespace DevExpress.XtraEditors
     Public Class LabelControl
         Inherits Label
 
+        ''' <summary>A label control sizes itself to its text.</summary>
         Public Sub New()
+            AutoSize = True
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
 

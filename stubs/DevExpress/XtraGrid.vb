@@ -87,7 +87,13 @@ Namespace DevExpress.XtraGrid
                     Controls.Add(_mainView.ViewControl)
                 Else
                     detail.LevelTemplate.GridControl = Me
-                    detail.LevelTemplate.Bind(New BindingSource(_source, detail.RelationName), _mainView)
+                    ' the lines of the master's current row (Mono's related BindingSource stays on the first row's)
+                    Dim relation = DirectCast(_source.List, ITypedList).GetItemProperties(Nothing).Find(detail.RelationName, False)
+                    Dim lines As New BindingSource
+                    Dim follow = Sub() lines.DataSource = If(_source.Current Is Nothing, Nothing, relation.GetValue(_source.Current))
+                    follow()
+                    AddHandler _source.CurrentChanged, Sub() follow()
+                    detail.LevelTemplate.Bind(lines, _mainView)
                     Dim split As New SplitContainer With {.Dock = DockStyle.Fill, .Orientation = Orientation.Horizontal}
                     split.Panel1.Controls.Add(_mainView.ViewControl)
                     split.Panel2.Controls.Add(detail.LevelTemplate.ViewControl)

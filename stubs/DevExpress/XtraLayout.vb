@@ -180,6 +180,8 @@ Namespace DevExpress.XtraLayout
 
         Private Const GroupCaption As Integer = 20
         Private ReadOnly _captions As New Dictionary(Of LayoutControlItem, Label)
+        Private ReadOnly _slots As New Dictionary(Of LayoutControlItem, Rectangle)
+        Private _scale As New SizeF(1, 1)
         Private ReadOnly _toolTip As New ToolTip
 
         Public Property Root As LayoutControlGroup
@@ -235,19 +237,62 @@ Namespace DevExpress.XtraLayout
 
         Private Sub PlaceItem(item As LayoutControlItem, container As Control, bounds As Rectangle)
             Dim caption As New Label With {.AutoSize = False, .TextAlign = ContentAlignment.MiddleLeft, .ImageAlign = ContentAlignment.MiddleLeft}
-            Dim captionWidth = If(item.TextVisible AndAlso item.Text <> "", Math.Max(item.TextSize.Width, TextRenderer.MeasureText(item.Text, Font).Width) + If(item.Image Is Nothing, 0, 18), 0)
-            caption.Bounds = New Rectangle(bounds.X, bounds.Y, captionWidth, Math.Min(bounds.Height, 24))
+            caption.Width = If(item.TextVisible AndAlso item.Text <> "", Math.Max(item.TextSize.Width, TextRenderer.MeasureText(item.Text, Font).Width) + If(item.Image Is Nothing, 0, 18), 0)
             container.Controls.Add(caption)
             _captions(item) = caption
+            _slots(item) = bounds
             If item.Control IsNot Nothing Then
-                Dim gap = If(captionWidth > 0, item.TextToControlDistance, 0)
-                Dim left = bounds.X + captionWidth + gap
                 item.Control.Parent = container
-                item.Control.Bounds = New Rectangle(left + 2, bounds.Y + 2, Math.Max(bounds.Right - left - 4, 10), Math.Max(bounds.Height - 4, item.Control.Height))
+                If TypeOf item.Control Is XtraEditors.LabelControl Then AddHandler item.Control.TextChanged, Sub() Reflow(item)
             End If
+            Arrange(item, bounds)
             AddHandler item.Changed, Sub() ShowItem(item)
             ShowItem(item)
         End Sub
+
+        Private Sub Arrange(item As LayoutControlItem, bounds As Rectangle)
+            Dim caption = _captions(item)
+            caption.Bounds = New Rectangle(bounds.X, bounds.Y, caption.Width, Math.Min(bounds.Height, 24))
+            If item.Control Is Nothing Then Return
+            Dim left = bounds.X + caption.Width + If(caption.Width > 0, item.TextToControlDistance, 0)
+            item.Control.Bounds = New Rectangle(left + 2, bounds.Y + 2, Math.Max(bounds.Right - left - 4, 10), Math.Max(bounds.Height - 4, item.Control.Height))
+        End Sub
+
+        ''' <summary>
+        ''' A label control sizes itself to its text: each item of its row gets the width its label needs,
+        ''' and the row's widest item gives up the room the others take.
+        ''' </summary>
+        Private Sub Reflow(changed As LayoutControlItem)
+            Dim row = _slots.Keys.Where(Function(i) _captions(i).Parent Is _captions(changed).Parent AndAlso _slots(i).Y = _slots(changed).Y AndAlso
+                                            _slots(i).Height = _slots(changed).Height).OrderBy(Function(i) _slots(i).X).ToList
+            Dim slots = row.Select(AddressOf Slot).ToList
+            Dim widths = row.Select(Function(i, k) Math.Max(slots(k).Width, Needed(i))).ToList
+            Dim widest = widths.IndexOf(widths.Max)
+            widths(widest) = Math.Max(Needed(row(widest)), widths(widest) - (widths.Sum - slots.Sum(Function(s) s.Width)))
+            Dim shift = 0
+            For k = 0 To row.Count - 1
+                Arrange(row(k), New Rectangle(slots(k).X + shift, slots(k).Y, widths(k), slots(k).Height))
+                shift += widths(k) - slots(k).Width
+            Next
+        End Sub
+
+        ''' <summary>The item's place now: the designer's, scaled as the form scaled its controls, in the scrolled container.</summary>
+        Private Function Slot(item As LayoutControlItem) As Rectangle
+            Dim scroll = DirectCast(_captions(item).Parent, ScrollableControl).AutoScrollPosition
+            Dim s = _slots(item)
+            Return New Rectangle(CInt(s.X * _scale.Width) + scroll.X, CInt(s.Y * _scale.Height) + scroll.Y, CInt(s.Width * _scale.Width), CInt(s.Height * _scale.Height))
+        End Function
+
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            _scale = New SizeF(_scale.Width * factor.Width, _scale.Height * factor.Height)
+            MyBase.ScaleControl(factor, specified)
+        End Sub
+
+        Private Function Needed(item As LayoutControlItem) As Integer
+            Dim label = TryCast(item.Control, XtraEditors.LabelControl)
+            If label Is Nothing Then Return 0
+            Return _captions(item).Width + If(_captions(item).Width > 0, item.TextToControlDistance, 0) + label.PreferredWidth + 6
+        End Function
 
         ''' <summary>Applies the item's visibility, caption, image and tooltip.</summary>
         Private Sub ShowItem(item As LayoutControlItem)

@@ -96,7 +96,6 @@ Namespace DevExpress.XtraTab
     Public Enum ClosePageButtonShowMode
         [Default]
         InActiveTabPageHeader
-        InAllTabPageHeaders
     End Enum
 
     Public Class XtraTabPage
@@ -125,13 +124,16 @@ Namespace DevExpress.XtraTab
 End Namespace
 
 Namespace DevExpress.XtraTabbedMdi
-    ''' <summary>A tab for each MDI child of MdiParent, under its ribbon; a tab shows its child maximized.</summary>
+    ''' <summary>
+    ''' A tab for each MDI child of MdiParent, under its ribbon; a tab shows its child maximized, and the
+    ''' active tab's close button closes its child.
+    ''' </summary>
     Public Class XtraTabbedMdiManager
         Inherits Component
         Implements ISupportInitialize
 
         Private _parent As Form
-        Private ReadOnly _tabs As New TabControl With {.Dock = DockStyle.Top, .Height = 24}
+        Private ReadOnly _tabs As New TabControl With {.Dock = DockStyle.Top, .Height = 24, .DrawMode = TabDrawMode.OwnerDrawFixed, .Padding = New Point(14, 3)}
         Private _switching As Boolean
 
         Public Sub New(container As IContainer)
@@ -139,9 +141,33 @@ Namespace DevExpress.XtraTabbedMdi
             AddHandler _tabs.SelectedIndexChanged, Sub()
                                                        If _switching OrElse _tabs.SelectedTab Is Nothing Then Return
                                                        Dim child = DirectCast(_tabs.SelectedTab.Tag, Form)
-                                                       child.WindowState = FormWindowState.Maximized
                                                        child.Activate()
+                                                       child.WindowState = FormWindowState.Maximized
                                                    End Sub
+            AddHandler _tabs.DrawItem, AddressOf DrawTab
+            AddHandler _tabs.MouseDown, Sub(s, e)
+                                            If _tabs.SelectedIndex >= 0 AndAlso ShowsCloseButton(_tabs.SelectedIndex) AndAlso CloseButton(_tabs.SelectedIndex).Contains(e.Location) Then
+                                                DirectCast(_tabs.SelectedTab.Tag, Form).Close()
+                                            End If
+                                        End Sub
+        End Sub
+
+        Private Function ShowsCloseButton(index As Integer) As Boolean
+            Return ClosePageButtonShowMode = XtraTab.ClosePageButtonShowMode.InActiveTabPageHeader AndAlso index = _tabs.SelectedIndex
+        End Function
+
+        Private Function CloseButton(index As Integer) As Rectangle
+            Dim header = _tabs.GetTabRect(index)
+            Return New Rectangle(header.Right - 16, header.Top + (header.Height - 12) \ 2, 12, 12)
+        End Function
+
+        Private Sub DrawTab(sender As Object, e As DrawItemEventArgs)
+            Dim header = e.Bounds
+            If ShowsCloseButton(e.Index) Then
+                header.Width -= 14
+                TextRenderer.DrawText(e.Graphics, "×", e.Font, CloseButton(e.Index), SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+            End If
+            TextRenderer.DrawText(e.Graphics, _tabs.TabPages(e.Index).Text, e.Font, header, SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
         End Sub
 
         Public Property ClosePageButtonShowMode As XtraTab.ClosePageButtonShowMode
