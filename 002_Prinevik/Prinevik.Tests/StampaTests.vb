@@ -20,6 +20,7 @@ Public Class StampaTests
         Using document = PdfDocument.Open(pdf.ToArray)
             Dim text = String.Join(" ", document.GetPages().Select(Function(p) p.Text))
             Assert.Contains("Ferramenta BianchiS.n.c.", text)
+            Assert.Contains("Tel. 02 1234567", text)
             Assert.Contains("Magazzino Bianchi", text)
             Assert.Contains("VITE10", text)
             Assert.Contains("Tassello nylon 8 mm", text)

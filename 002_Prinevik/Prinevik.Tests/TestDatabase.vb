@@ -32,10 +32,10 @@ Public Class TestDatabase
 
     ''' <summary>An order of customer 01001 dated the given day, with two lines, as ordineForm saves it; returns its id.</summary>
     Public Function Ordine(numero As String, data As Date, Optional inviato As Boolean = False) As Integer
-        Query("INSERT INTO ORDINI (COD_CF, RAG_SOC_CF, RAG_SOC_CF_INT, INDI_CF, CAP_CF, COMUNE_CF, PROVINCIA_CF, NUMERO, CONSEGNA, NOTEORDINE, INVIATO, " &
+        Query("INSERT INTO ORDINI (COD_CF, RAG_SOC_CF, RAG_SOC_CF_INT, INDI_CF, CAP_CF, COMUNE_CF, PROVINCIA_CF, TEL_CF, NUMERO, CONSEGNA, NOTEORDINE, INVIATO, " &
               "DES_PAGA, DES_TIPO_PORTO, RAGSOC_VETT, EMAILCC, DATAORDINE, NUMDEST, DES_DEST_MERCE, INDI_DEST_MERCE, CAP_DEST_MERCE, COMUNE_DEST_MERCE, " &
               "PROVINCIA_DEST_MERCE, RIFERIMENTO_DEST_MERCE, FLAG_IN_NOTA, NOTE_CONSEGNA) VALUES ('01001', 'Ferramenta Bianchi', 'S.n.c.', 'Via Roma 10', " &
-              "'20100', 'Milano', 'MI', @p0, @p1, 'Consegnare al mattino', @p2, 'Bonifico 30 gg', 'Franco', 'BRT', '', @p3, 1, 'Magazzino Bianchi', " &
+              "'20100', 'Milano', 'MI', '02 1234567', @p0, @p1, 'Consegnare al mattino', @p2, 'Bonifico 30 gg', 'Franco', 'BRT', '', @p3, 1, 'Magazzino Bianchi', " &
               "'Via Larga 3', '20090', 'Segrate', 'MI', 'Sig. Neri', 'NO', '')", numero, data.AddDays(7), inviato, data)
         Dim id = CInt(Query("SELECT MAX(IDORDINE) FROM ORDINI").Rows(0)(0))
         Query("INSERT INTO RIGHEORDINI (IDORDINE, CDART, DESCRIZIONE, UM, QTA, PREZZO, SC1, SC2, PREZZONETTO, IMPORTONETTO, PROMO, POS, DESCRPROMO, PESO, GIACENZA, COMPOSTO, NOTE_ARTICOLO) VALUES " &

@@ -40,9 +40,8 @@ Friend Module DataAccess
 
     Function DisplayText(value As Object, Optional format As String = "") As String
         If value Is Nothing OrElse TypeOf value Is DBNull Then Return ""
-        If Not String.IsNullOrEmpty(format) AndAlso TypeOf value Is IFormattable Then
-            Return If(format.Contains("{"), String.Format(format, value), CType(value, IFormattable).ToString(format, Nothing))
-        End If
-        Return value.ToString
+        If String.IsNullOrEmpty(format) Then Return value.ToString
+        If format.Contains("{") Then Return String.Format(format, value)
+        Return If(TypeOf value Is IFormattable, CType(value, IFormattable).ToString(format, Nothing), value.ToString)
     End Function
 End Module

@@ -556,14 +556,6 @@ Namespace DevExpress.XtraBars.Alerter
 
     Public Class AlertClickEventArgs
         Inherits EventArgs
-
-        Public Sub New(caption As String, text As String)
-            Me.Caption = caption
-            Me.Text = text
-        End Sub
-
-        Public ReadOnly Property Caption As String
-        Public ReadOnly Property Text As String
     End Class
 
     Public Delegate Sub AlertClickEventHandler(sender As Object, e As AlertClickEventArgs)
@@ -597,7 +589,7 @@ Namespace DevExpress.XtraBars.Alerter
             alert.Location = New Point(If(right, area.Right - alert.Width - 8, area.Left + 8), If(bottom, area.Bottom - alert.Height - 8, area.Top + 8))
             Dim clicked = Sub()
                               alert.Close()
-                              RaiseEvent AlertClick(Me, New AlertClickEventArgs(caption, text))
+                              RaiseEvent AlertClick(Me, New AlertClickEventArgs)
                           End Sub
             AddHandler body.Click, clicked
             Dim timer As New Timer With {.Interval = Math.Max(AutoFormDelay, 1)}

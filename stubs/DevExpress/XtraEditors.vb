@@ -366,10 +366,6 @@ Namespace DevExpress.XtraEditors
             Return DataAccess.FieldValue(LookUpProperties.RowOfValue(_value), fieldName)
         End Function
 
-        Public Function GetSelectedDataRow() As Object
-            Return LookUpProperties.RowOfValue(_value)
-        End Function
-
         Protected Overrides Sub OnTyped()
             If Focused OrElse PopupOpen Then ShowPopup()
         End Sub
@@ -384,7 +380,7 @@ Namespace DevExpress.XtraEditors
             If Not PopupOpen Then ShowValue()
         End Sub
 
-        Protected MustOverride Function PopupColumns() As List(Of KeyValuePair(Of String, String))
+        Protected MustOverride Function PopupColumns() As List(Of LookUpColumnInfo)
 
         Protected Overrides Function CreatePopupContent() As Control
             Dim typed = If(Text = LookUpProperties.NullText OrElse Text = DataAccess.DisplayText(DataAccess.FieldValue(LookUpProperties.RowOfValue(_value), LookUpProperties.DisplayField)), "", Text)
@@ -394,10 +390,10 @@ Namespace DevExpress.XtraEditors
                                            .MultiSelect = False, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
             Dim columns = PopupColumns()
             For Each c In columns
-                _grid.Columns.Add(c.Key, c.Value)
+                _grid.Columns.Add(c.FieldName, c.Caption)
             Next
             For Each r In _shownRows
-                _grid.Rows.Add(columns.Select(Function(c) CObj(DataAccess.DisplayText(DataAccess.FieldValue(r, c.Key)))).ToArray)
+                _grid.Rows.Add(columns.Select(Function(c) CObj(DataAccess.DisplayText(DataAccess.FieldValue(r, c.FieldName), c.FormatString))).ToArray)
             Next
             AddHandler _grid.CellClick, Sub(s, e) If e.RowIndex >= 0 Then Choose(e.RowIndex)
             ' what is typed while the list has the focus goes on into the editor's text
@@ -463,9 +459,9 @@ Namespace DevExpress.XtraEditors
             Return New RepositoryItemLookUpEdit
         End Function
 
-        Protected Overrides Function PopupColumns() As List(Of KeyValuePair(Of String, String))
-            Dim shown = Properties.Columns.Where(Function(c) c.Visible).Select(Function(c) New KeyValuePair(Of String, String)(c.FieldName, c.Caption)).ToList
-            If shown.Count = 0 Then shown.Add(New KeyValuePair(Of String, String)(Properties.DisplayField, Properties.DisplayField))
+        Protected Overrides Function PopupColumns() As List(Of LookUpColumnInfo)
+            Dim shown = Properties.Columns.Where(Function(c) c.Visible).ToList
+            If shown.Count = 0 Then shown.Add(New LookUpColumnInfo(Properties.DisplayField, Properties.DisplayField))
             Return shown
         End Function
     End Class
@@ -484,20 +480,20 @@ Namespace DevExpress.XtraEditors
             Return New RepositoryItemSearchLookUpEdit
         End Function
 
-        Protected Overrides Function PopupColumns() As List(Of KeyValuePair(Of String, String))
-            Dim shown As New List(Of KeyValuePair(Of String, String))
+        Protected Overrides Function PopupColumns() As List(Of LookUpColumnInfo)
+            Dim shown As New List(Of LookUpColumnInfo)
             If Properties.View IsNot Nothing Then
                 For Each c In Properties.View.Columns.Where(Function(x) x.Visible).OrderBy(Function(x) x.VisibleIndex)
-                    shown.Add(New KeyValuePair(Of String, String)(c.FieldName, c.Caption))
+                    shown.Add(New LookUpColumnInfo(c.FieldName, c.Caption))
                 Next
             End If
-            If shown.Count = 0 Then shown.Add(New KeyValuePair(Of String, String)(Properties.DisplayField, Properties.DisplayField))
+            If shown.Count = 0 Then shown.Add(New LookUpColumnInfo(Properties.DisplayField, Properties.DisplayField))
             Return shown
         End Function
 
         Protected Overrides Function Matches(row As Object, typed As String) As Boolean
             If typed = "" Then Return True
-            Return PopupColumns().Any(Function(c) DataAccess.DisplayText(DataAccess.FieldValue(row, c.Key)).StartsWith(typed, StringComparison.CurrentCultureIgnoreCase))
+            Return PopupColumns().Any(Function(c) DataAccess.DisplayText(DataAccess.FieldValue(row, c.FieldName)).StartsWith(typed, StringComparison.CurrentCultureIgnoreCase))
         End Function
 
         Protected Overrides ReadOnly Property PopupSize As Size

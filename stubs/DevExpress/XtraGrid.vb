@@ -112,9 +112,8 @@ Namespace DevExpress.XtraGrid
 
         Friend Sub ViewEntered(view As BaseView)
             If view Is _focusedView Then Return
-            Dim previous = _focusedView
             _focusedView = view
-            RaiseEvent FocusedViewChanged(Me, New ViewFocusEventArgs(previous, view))
+            RaiseEvent FocusedViewChanged(Me, New ViewFocusEventArgs(view))
         End Sub
 
         Public Sub ForceInitialize()
@@ -131,11 +130,6 @@ Namespace DevExpress.XtraGrid
             Using link As New XtraPrinting.PrintableComponentLink With {.Component = Me}
                 link.Print()
             End Using
-        End Sub
-
-        Public Sub ShowPrintPreview()
-            Dim link As New XtraPrinting.PrintableComponentLink With {.Component = Me}
-            link.ShowPreview()
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
@@ -229,12 +223,10 @@ Namespace DevExpress.XtraGrid
     Public Class ViewFocusEventArgs
         Inherits EventArgs
 
-        Public Sub New(previousView As BaseView, view As BaseView)
-            Me.PreviousView = previousView
+        Public Sub New(view As BaseView)
             Me.View = view
         End Sub
 
-        Public ReadOnly Property PreviousView As BaseView
         Public ReadOnly Property View As BaseView
     End Class
 End Namespace

@@ -31,7 +31,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property ListSourceRowIndex As Integer
         Public ReadOnly Property Row As Object
         Public ReadOnly Property IsGetData As Boolean = True
-        Public ReadOnly Property IsSetData As Boolean
         Public Property Value As Object
     End Class
 
@@ -296,7 +295,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             For Each column In VisibleColumns
                 Dim shown As DataGridViewColumn
                 Dim button = TryCast(column.ColumnEdit, RepositoryItemButtonEdit)
-                If button IsNot Nothing AndAlso button.TextEditStyle = XtraEditors.Controls.TextEditStyles.HideTextEditor Then
+                If button IsNot Nothing AndAlso button.TextEditStyle <> XtraEditors.Controls.TextEditStyles.Standard Then
                     Dim caption = button.Buttons.Select(Function(b) If(b.Caption <> "", b.Caption, b.ToolTip)).FirstOrDefault
                     shown = New DataGridViewButtonColumn With {.Text = If(caption, "..."), .UseColumnTextForButtonValue = True}
                 Else

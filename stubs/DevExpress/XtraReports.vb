@@ -77,10 +77,6 @@ Namespace DevExpress.XtraReports.UI
         Inherits Band
     End Class
 
-    Public Class ReportFooterBand
-        Inherits Band
-    End Class
-
     ''' <summary>Repeats its detail band for each item of the list DataMember names on the current row.</summary>
     Public Class DetailReportBand
         Inherits Band
@@ -109,10 +105,8 @@ Namespace DevExpress.XtraReports.UI
                     For Each item In items
                         PrintBand(builder, detail.Bands.OfType(Of DetailBand).FirstOrDefault, item, detail.DataMember)
                     Next
-                    PrintBand(builder, detail.Bands.OfType(Of ReportFooterBand).FirstOrDefault, row, "")
                 Next
             Next
-            If rows.Count > 0 Then PrintBand(builder, Bands.OfType(Of ReportFooterBand).FirstOrDefault, rows(rows.Count - 1), "")
             If builder.Pages.Count = 0 Then builder.Reserve(0)
             PrintingSystem.Pages = builder.Pages
         End Sub

@@ -48,15 +48,12 @@ Public Class Servizi
         If dnn Then
             Select Case operation
                 Case "Login" : Return Reply(operation, MessageInfo(Login(arg("userName"), arg("password"), "D"), Bridevik))
-                Case "TestLogin" : Return Reply(operation, New XText(TestLogin(arg("user"), arg("pwd"), "D")))
-                Case "Versione" : Return Reply(operation, New XText(Versione()))
                 Case "AddEmailMessage" : Return Reply(operation, AddEmailMessage(call_.Elements().First()))
             End Select
         Else
             Select Case operation
                 Case "Login" : Return Reply(operation, MessageInfo(Login(arg("userName"), arg("password"), "A"), Service))
-                Case "TestLogin" : Return Reply(operation, New XText(TestLogin(arg("user"), arg("pwd"), "A")))
-                Case "Versione", "Versione_v2", "Versione_v3" : Return Reply(operation, New XText(Versione()))
+                Case "Versione_v3" : Return Reply(operation, New XText(Versione()))
                 Case "GetCliente" : Return Reply(operation, Record(Righe("Cliente", "COD_CF", arg("codCf")).FirstOrDefault, CampiCliente))
                 Case "GetDestinazione"
                     Dim found = Righe("Destinazione", "COD_CF", arg("codCf")).FirstOrDefault(Function(d) Campo(d, "NUMDEST") = arg("numDest"))
@@ -86,10 +83,6 @@ Public Class Servizi
     Private Function Login(user As String, password As String, tipo As String) As Tuple(Of Boolean, String)
         Dim found = Righe("Utente", "Codice", user).FirstOrDefault(Function(u) Campo(u, "Password") = password AndAlso (tipo Is Nothing OrElse Campo(u, "Tipo") = tipo))
         Return Tuple.Create(found IsNot Nothing, If(found Is Nothing, "Utente o password non validi.", Campo(found, "Nome")))
-    End Function
-
-    Private Function TestLogin(user As String, password As String, tipo As String) As String
-        Return If(Login(user, password, tipo).Item1, "OK", "Utente o password non validi.")
     End Function
 
     Private Function Versione() As String

@@ -21,14 +21,6 @@ Public Enum TaskDialogIcon
 End Enum
 
 Public Class TaskDialogButton
-    Public Sub New()
-    End Sub
-
-    Public Sub New(buttonId As Integer, buttonText As String)
-        Me.ButtonId = buttonId
-        Me.ButtonText = buttonText
-    End Sub
-
     Public Property ButtonId As Integer
     Public Property ButtonText As String
 End Class
@@ -66,7 +58,7 @@ Public Class TaskDialog
             Dim layout As New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill, .Padding = New Padding(10)}
             Dim icon As Icon = If(CustomMainIcon, SystemIconFor(MainIcon))
             If icon IsNot Nothing Then layout.Controls.Add(New PictureBox With {.Image = icon.ToBitmap, .SizeMode = PictureBoxSizeMode.AutoSize}, 0, 0)
-            Dim texts As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True}
+            Dim texts As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .WrapContents = False, .AutoSize = True}
             If Not String.IsNullOrEmpty(MainInstruction) Then
                 texts.Controls.Add(New Label With {.Text = MainInstruction, .AutoSize = True, .MaximumSize = New Size(480, 0),
                                                    .Font = New Font(dlg.Font.FontFamily, 11, FontStyle.Bold), .ForeColor = Color.Navy})
