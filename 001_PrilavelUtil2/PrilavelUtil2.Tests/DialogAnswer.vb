@@ -19,7 +19,8 @@ Public Class DialogAnswer
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+        ' the dialog on top: the newest
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
             If Not f.Modal OrElse Not f.Visible Then Continue For
             Dim click = _clicks(Math.Min(Captions.Count, _clicks.Length - 1))
             Captions.Add(f.Text)

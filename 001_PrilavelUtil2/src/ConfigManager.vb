@@ -103,6 +103,11 @@ Public NotInheritable Class ConfigManager
         doc.Load(_configFile)
 
         Dim appSettings As XmlNode = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
+        If appSettings Is Nothing Then
+            AddSection(APPSETTINGS_KEY)
+            doc.Load(_configFile)
+            appSettings = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
+        End If
         Dim xmlNode As XmlNode = appSettings.SelectSingleNode(String.Format(xPathKey, Key))
 
         If xmlNode Is Nothing Then

@@ -25,7 +25,7 @@ Public Class CryptoManager
         Dim rea As RijndaelManaged
         Dim b(), restorage(-1) As Byte
 
-        b = Encoding.ASCII.GetBytes(src.ToCharArray())
+        b = Encoding.UTF8.GetBytes(src.ToCharArray())
 
         s = New MemoryStream()
 
@@ -79,9 +79,7 @@ Public Class CryptoManager
 
         rtrn = New StringBuilder()
 
-        For i = 0 To b.Length - 1
-            rtrn.Append(ChrW(b(i)))
-        Next
+        rtrn.Append(Encoding.UTF8.GetString(b))
 
         Dim c As Char()
         c = rtrn.ToString().ToCharArray()

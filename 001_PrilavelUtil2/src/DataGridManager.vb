@@ -7,9 +7,9 @@ Public NotInheritable Class DataGridManager
     Public Shared Sub AutoSize(ByVal dg As DataGrid)
 
         Dim mycolumnstyle As DataGridColumnStyle
+        Dim currentcolumn As GridColumnStylesCollection = dg.TableStyles(0).GridColumnStyles
         Dim g As Graphics = dg.CreateGraphics()
         Dim msize As SizeF
-        Dim currentcolumn As GridColumnStylesCollection = dg.TableStyles(0).GridColumnStyles
         Dim widestrunningwidth As Single = 0
         Dim currentcolumnwidth As Integer
         Dim widestcellinthiscolumn As Integer = 0

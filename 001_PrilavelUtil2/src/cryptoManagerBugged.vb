@@ -9,6 +9,11 @@ Public Class CryptoManagerBugged
     ' l'implementazione dell'algoritmo
     ' utilizzato per criptare/decriptare
     Private __CryptoService As SymmetricAlgorithm
+    ' La password e il sale casuale da cui è ricavata la chiave:
+    ' il sale viene scritto in testa a ogni stringa criptata
+    Private __Password() As Byte
+    Private __Salt(15) As Byte
+    Private Const ITERAZIONI As Integer = 100000
 #End Region
 
 #Region " Costruttore della classe "
@@ -20,11 +25,11 @@ Public Class CryptoManagerBugged
     ''' <param name="privateKey">Stringa considerata come 
     ''' chiave privata da utilizzare.</param>
     ''' <remarks>In questo esempio come algoritmo di sicurezza
-    ''' viene utilizzato il RC2</remarks>
+    ''' viene utilizzato l'AES</remarks>
     Public Sub New(ByVal privateKey As String)
 
         ' Dichiaro e inizializzo l'algoritmo utilizzato.
-        Me.__CryptoService = New RC2CryptoServiceProvider()
+        Me.__CryptoService = Aes.Create()
 
         ' Genero la chiave a partire da quella passata conme parametro
         Me.SetPrivateKey(privateKey)
@@ -56,34 +61,28 @@ Public Class CryptoManagerBugged
         ' Converto la stringa passata 
         ' in un array di bytes
         Dim bInput() As Byte = _
-            Encoding.ASCII.GetBytes(Source)
+            Encoding.UTF8.GetBytes(Source)
 
-        ' Creo un buffer che accoglierà il contenuto
+        ' Ogni stringa ha il proprio vettore di inizializzazione casuale
+        Me.__CryptoService.GenerateIV()
+
+        ' Creo un buffer che accoglierà il sale, il vettore e il contenuto
         ' della stringa passata dopo il processo di critpaggio.
-        Dim output As New MemoryStream()
+        Using output As New MemoryStream()
+            output.Write(Me.__Salt, 0, Me.__Salt.Length)
+            output.Write(Me.__CryptoService.IV, 0, Me.__CryptoService.IV.Length)
 
-        ' Critto la stringa.
-        Dim encryptor As ICryptoTransform = _
-            Me.__CryptoService.CreateEncryptor()
-        Dim cs As New CryptoStream(output, encryptor, CryptoStreamMode.Write)
-        cs.Write(bInput, 0, bInput.Length)
-        cs.FlushFinalBlock()
+            ' Critto la stringa.
+            Using encryptor As ICryptoTransform = Me.__CryptoService.CreateEncryptor(), _
+                  cs As New CryptoStream(output, encryptor, CryptoStreamMode.Write)
+                cs.Write(bInput, 0, bInput.Length)
+                cs.FlushFinalBlock()
 
-        ' A questo punto il contenuto del buffer di output
-        ' viene scritto come array di bytes
-        Dim res() As Byte = output.GetBuffer()
-
-        ' Determino il primo carattere nullo.
-        Dim intPos As Integer
-        For intPos = 0 To res.Length - 1
-            If res(intPos) = 0 Then
-                Exit For
-            End If
-        Next
-
-        ' Restituisco la stringa 
-        ' criptata in BASE64
-        Return System.Convert.ToBase64String(res, 0, intPos)
+                ' Restituisco il contenuto del buffer di output
+                ' criptato in BASE64
+                Return System.Convert.ToBase64String(output.ToArray())
+            End Using
+        End Using
 
     End Function
 #End Region
@@ -112,21 +111,24 @@ Public Class CryptoManagerBugged
         Dim bInput() As Byte = _
             System.Convert.FromBase64String(EncSource)
 
+        ' In testa ci sono il sale e il vettore di inizializzazione:
+        ' un sale diverso dal mio vuole la chiave ricavata da quel sale
+        Dim salt(Me.__Salt.Length - 1) As Byte
+        Dim iv(Me.__CryptoService.BlockSize \ 8 - 1) As Byte
+        Array.Copy(bInput, 0, salt, 0, salt.Length)
+        Array.Copy(bInput, salt.Length, iv, 0, iv.Length)
+        Dim key() As Byte = If(salt.SequenceEqual(Me.__Salt), Me.__CryptoService.Key, Me.DeriveKey(salt))
+        Dim start As Integer = salt.Length + iv.Length
+
         ' Creo un buffer che accoglierà il contenuto decriptato
         ' della stringa passata
-        Dim output As New MemoryStream(bInput, 0, bInput.Length)
-
-        ' Decritto la stringa
-        Dim encryptor As ICryptoTransform = _
-            Me.__CryptoService.CreateDecryptor()
-
-        Dim cs As New CryptoStream(output, _
-                       encryptor, _
-                       CryptoStreamMode.Read)
-
-        ' Leggo poi il risultato tramite uno stream reader
-        Dim sr As New StreamReader(cs)
-        Return sr.ReadToEnd()
+        Using output As New MemoryStream(bInput, start, bInput.Length - start), _
+              decryptor As ICryptoTransform = Me.__CryptoService.CreateDecryptor(key, iv), _
+              cs As New CryptoStream(output, decryptor, CryptoStreamMode.Read), _
+              sr As New StreamReader(cs)
+            ' Leggo poi il risultato tramite uno stream reader
+            Return sr.ReadToEnd()
+        End Using
 
     End Function
 #End Region
@@ -136,7 +138,7 @@ Public Class CryptoManagerBugged
 #Region " Metodi Privati di inizializzazione "
     ''' <summary>
     ''' Data una stringa genera la chiave segreta
-    ''' e il vettore di inizializzazione dell'algoritmo.
+    ''' con un sale casuale.
     ''' </summary>
     ''' <param name="theKey">Stringa considerata come 
     ''' chiave privata da utilizzare.</param>
@@ -159,117 +161,30 @@ Public Class CryptoManagerBugged
 
         'Nota: il contrario di questo algoritmo
         'è :
-        '           System.Text.Encoding.ASCII.GetString(bInput)
+        '           System.Text.Encoding.UTF8.GetString(bInput)
 
         ' Per la chiave devro partire da un sub encoding
         ' binario della input stringa
 
         ' Convert the string to a byte array
-        Dim bKey() As Byte = Encoding.ASCII.GetBytes(theKey)
+        Me.__Password = Encoding.UTF8.GetBytes(theKey)
 
-
-        ' Calculate SHA-1-Hash    ----- (2)
-        ' 
-        Dim sha1 As New SHA1CryptoServiceProvider
-        Dim bHash() As Byte = sha1.ComputeHash(bKey)
-
-
-        ' Calculate the matching IV       ---- (3)
-        '-- How long the vector should be ??????
-        '--
-        '-------------------------------------------
-
-        ' Number of bits for an exact IV
-        Dim vecLength As Integer = bHash.Length * 8
-
-        ' Check for longest supported key
-        ' Esempio DES tradizionale 56 bit
-        ' RC2 supporta 128 bit
-        ' AES supporta 128/256 bit
-        ' TripleDES supporta 128/192 bit / Piccola considerazione.
-        Do While Not Me.__CryptoService.ValidKeySize(vecLength)
-            vecLength -= 8
-        Loop
-        vecLength \= 8
-        ' Now finally build the key
-        ' The key might be too short, but
-        ' this only depends on LegalKeySizes() (---> see 4.)
-        Dim bKy(vecLength - 1) As Byte
-        Array.Copy(bHash, 0, bKy, 0, vecLength)
-        Me.__CryptoService.Key = bKy
-        ' Just a nice gesture. Faults in the byte
-        ' array should occur while setting the IV
-        ' and not when calculating the vector length.
-        Dim vecLength2 As Integer = Me.__CryptoService.IV.Length
-
-        Dim bVec(vecLength2 - 1) As Byte
-
-        ' Actually one would be more careful here
-        ' and hash again, for example, by using BLOCK
-        ' constraints of the IV (RFC 2630). But that's
-        ' too complicated right now.
-        Array.Copy(bHash, bHash.Length - vecLength2, _
-                   bVec, 0, vecLength2)
-
-        ' To guarantee a certain randomness of the frame
-        ' the replacement vector should be inverted
-        ' if the Encryption is used in reciprocal applications.
-        '
-        ' This has consequences for Chiper Blocks BlockChiper.
-        ' Assume IV consists of a 64 bit
-        ' vector {0,1,2,3,4,5,6,7}
-        ' and is XORed with a 64 bit
-        ' key {8,9,10,11,12,13,14,15} so
-        ' that the first byte is the result of IV[0] XOR key[0].
-        ' For a sender this means
-        ' IV = {0,1,2,3,4,5,6,7}
-        ' IV_initial = WhatEverInvariantSuitableVector()
-        ' 0 ^ 8 = 8 = SENT
-        ' 1 ^ 9 = 8 = SENT
-        ' 2 ^ 10 = 8 = SENT
-        ' 3 ^ 11 = 8 = SENT
-        ' 4 ^ 12 = 8 = SENT
-        ' 5 ^ 13 = 8 = SENT
-        ' 6 ^ 14 = 8 = SENT
-        ' 7 ^ 15 = 8 = SENT
-        ' whereas for a receiver
-        ' 0 ^ 8= 8 = RECIEVED
-        ' 1 ^ 9= 8 = RECIEVED
-        ' 2 ^ 10= 8 = RECIEVED
-        ' 3 ^ 11= 8 = RECIEVED
-        ' 4 ^ 12= 8 = RECIEVED
-        ' 5 ^ 13= 8 = RECIEVED
-        ' 6 ^ 14= 8 = RECIEVED
-        ' 7 ^ 15= 8 = RECIEVED<----- Mistake
-        ' In order to make it easier for the receiver, the
-        ' vector can be sent inverted.
-        ' 0 ^ 8 = 8 = SENT
-        ' 7 ^ 15 = 8 = SENT
-        ' 6 ^ 14 = 8 = SENT
-        ' 5 ^ 13 = 8 = SENT
-        ' 4 ^ 12 = 8 = SENT
-        ' 3 ^ 11 = 8 = SENT
-        ' 2 ^ 10 = 8 = SENT
-        ' 1 ^ 9 = 8 = SENT
-        ' Receiver then gets the original vector
-        ' 0 ^ 8= 8 = RECIEVED
-        ' 7 ^ 15= 8 = RECIEVED
-        ' 6 ^ 14= 8 = RECIEVED
-        ' 5 ^ 13= 8 = RECIEVED
-        ' 4 ^ 12= 8 = RECIEVED
-        ' 3 ^ 11= 8 = RECIEVED
-        ' 2 ^ 10= 8 = RECIEVED
-        ' 1 ^ 9= 8 = RECIEVED
-        '
-        ' For a matching thinking you can invert the frame,
-        ' for instance with System.Array.Reverse(bVec)
-        ' This is however, not a necessary constraint.
-        Array.Reverse(bVec)
-
-        Me.__CryptoService.IV = bVec
-
+        ' A random salt, then the key derived from it    ----- (2)
+        Using rng As RandomNumberGenerator = RandomNumberGenerator.Create()
+            rng.GetBytes(Me.__Salt)
+        End Using
+        Me.__CryptoService.Key = Me.DeriveKey(Me.__Salt)
 
     End Sub
+
+    ''' <summary>
+    ''' La chiave ricavata dalla password e dal sale con PBKDF2 (HMAC-SHA256).
+    ''' </summary>
+    Private Function DeriveKey(ByVal salt() As Byte) As Byte()
+        Using kdf As New Rfc2898DeriveBytes(Me.__Password, salt, ITERAZIONI, HashAlgorithmName.SHA256)
+            Return kdf.GetBytes(Me.__CryptoService.KeySize \ 8)
+        End Using
+    End Function
 
 #End Region
 

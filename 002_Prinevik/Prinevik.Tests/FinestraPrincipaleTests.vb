@@ -61,6 +61,23 @@ Public Class FinestraPrincipaleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AutomaticUpdate_TurnedOnWhileAnOrderIsOpen_DoesNotOpenSincronizza()
+        Using form = Apri()
+            form.bbiNuovoOrdine.PerformClick()
+            Dim ordine = form.MdiChildren.OfType(Of ordineForm).Single
+            Attendi(Function() ordine.lkpListino.Enabled AndAlso ordine.lkpPromo.Enabled AndAlso ordine.SearchLookUpEditCliente.Enabled)
+            Impostazioni.AutoUpdate = True
+            ' the change event, to this window's handler alone: the windows of earlier tests are still subscribed
+            Dim handlers = DirectCast(GetType(EventService).GetField("AutoUpdateChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), [Delegate])
+            Using answer As New DialogAnswer("Sì", "OK")
+                handlers.GetInvocationList.Single(Function(h) h.Target Is form).DynamicInvoke()
+                Assert.Equal({"Vuoi aggiornare adesso i dati ?", "Prima di aggiornare devi chiudere tutte le schede ordini e clienti."}, answer.Texts)
+            End Using
+            Assert.Empty(form.MdiChildren.OfType(Of sincroForm))
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Impostazioni.AutoUpdate = False
         _db.Dispose()

@@ -75,6 +75,33 @@ Public Class OrdineTests
         Assert.Equal({0D, 0.1D}, Enumerable.Range(0, 2).Select(Function(i) CDec(_form.GridView1.GetRowCellValue(i, "Sconto2"))))
     End Sub
 
+    <Fact>
+    Public Sub ClearingTheCustomer_ClearsItsDetails()
+        _form.SearchLookUpEditCliente.EditValue = Nothing
+        Attendi(Function() Not _form.bwDestinazioni.IsBusy)
+        Assert.Equal("", _form.lblDitta.Text)
+        Assert.Equal("", _form.txtDescDestMerce.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ALoadThatFails_IsShown_AndItsLookupStaysDisabled()
+        _db.Query("DROP TABLE DESTINAZIONI")
+        Using answer As New DialogAnswer("OK")
+            _form.SearchLookUpEditCliente.EditValue = "01002"
+            Attendi(Function() answer.Texts.Count = 1)
+            Assert.Contains("DESTINAZIONI", answer.Texts.Single)
+        End Using
+        ' no database file at all: customers, articles and promotions
+        AppDomain.CurrentDomain.SetData("DataDirectory", Path.Combine(_db.Folder, "assente"))
+        Using form As New ordineForm, answer As New DialogAnswer("OK")
+            form.Show()
+            Attendi(Function() answer.Texts.Count = 3 AndAlso Not form.bwClienti.IsBusy)
+            Assert.All(answer.Texts, Sub(text) Assert.Contains("prinevik.mdb", text))
+            Assert.False(form.SearchLookUpEditCliente.Enabled)
+            Assert.False(form.lkpListino.Enabled)
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not _form.IsDisposed Then
             Using New DialogAnswer("No")

@@ -61,6 +61,20 @@ Public Class OrdiniTests
     End Sub
 
     <Fact>
+    Public Sub Edit_ADestinationListThatCantBeRead_IsShown()
+        Using form As New EditOrdineForm With {.IdOrdine = _oggi}
+            form.LoadOrdine()
+            _db.Query("DROP TABLE DESTINAZIONI")
+            Using answer As New DialogAnswer("OK")
+                form.Show()
+                Attendi(Function() answer.Texts.Count = 1 AndAlso form.lkpListino.Enabled)
+                Assert.Contains("DESTINAZIONI", answer.Texts.Single)
+            End Using
+            Assert.False(form.lkpDestinazioni.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Invia_SendsTheFocusedOrder_MarksItSentAndSaysSo_AWrongPasswordShowsOnlyTheRefusal()
         Using form As New ordiniForm
             form.Show()

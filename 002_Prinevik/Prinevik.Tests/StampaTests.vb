@@ -48,6 +48,12 @@ Public Class StampaTests
         Assert.Contains("Destinazione: Magazzino Bianchi, Via Larga 3 (20090) Segrate (MI)", text)
     End Sub
 
+    <Fact>
+    Public Sub TheUnavailableWarning_IsRaisedAboveTheStock_NotForALineWithNoStockFigure()
+        Assert.True(New RigaInfo With {.Qta = 5, .Giacenza = 2}.WarningNonDisponibile)
+        Assert.False(New RigaInfo With {.Qta = 5}.WarningNonDisponibile)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         _db.Dispose()
     End Sub

@@ -76,7 +76,7 @@ Public Class ClienteService
             tCMDText.Append("TEL_CF=?,")
             tCMDText.Append("FAX_CF=?,")
             tCMDText.Append("E_MAIL_CF=?,")
-            tCMDText.Append("P_IVA_CF=?")
+            tCMDText.Append("P_IVA_CF=? ")
             tCMDText.Append("WHERE COD_CF=?")
 
             Dim tCmd As New OleDbCommand(tCMDText.ToString, conn)

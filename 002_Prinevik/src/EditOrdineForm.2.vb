@@ -180,6 +180,10 @@ Partial Class EditOrdineForm
     End Sub
 
     Private Sub bwArticoli_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwArticoli.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         MostraListino(lkpListino, e.Result)
     End Sub
 
@@ -188,6 +192,10 @@ Partial Class EditOrdineForm
     End Sub
 
     Private Sub bwPromo_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwPromo.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         MostraPromo(lkpPromo, e.Result)
     End Sub
 

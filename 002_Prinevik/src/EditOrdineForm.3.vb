@@ -50,10 +50,10 @@ Partial Public Class EditOrdineForm
     End Function
 
     Private Function ControllaQuantita() As Boolean
-        ' Stops at the first line with a negative quantity and names its article code in the
+        ' Stops at the first line with a quantity below 1 and names its article code in the
         ' message.
         For Each riga In _objOrdine.Righe
-            If riga.Qta < 0 Then
+            If riga.Qta < 1 Then
                 MsgBoxManager.ShowMessage(String.Format("Non è possibile inserire quantità minori di 1. Controlla l'articolo {0}", riga.CdArt), MessageBoxIcon.Warning, MessageBoxButtons.OK)
                 Return False
             End If
@@ -114,7 +114,11 @@ Partial Public Class EditOrdineForm
 
     Private Sub bwDestinazioni_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwDestinazioni.RunWorkerCompleted
 
-        ' Runs on the UI thread. If DoWork threw, reading e.Result raises that error here.
+        ' Runs on the UI thread. If DoWork threw, its error is shown and the lookup stays disabled.
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         lkpDestinazioni.Properties.DataSource = e.Result
         lkpDestinazioni.Properties.DisplayMember = "DESCRIZIONE"
         lkpDestinazioni.Properties.ValueMember = "NUMDEST"

@@ -12,7 +12,13 @@ Public Class LoginAgenteStrategy
         prinevikSrv.Endpoint.Address = New System.ServiceModel.EndpointAddress(New Uri(My.Settings.WebService))
 
         Dim esito As PrinevikService.MessageInfo
-        esito = prinevikSrv.Login(utente, password)
+        Try
+            esito = prinevikSrv.Login(utente, password)
+            prinevikSrv.Close()
+        Catch
+            prinevikSrv.Abort()
+            Throw
+        End Try
 
         ' Both strategies return Prinevik.MessageInfo, whichever service proxy answered.
         Return New MessageInfo(esito.Msg, esito.Iderr, esito.Retval)
@@ -31,8 +37,14 @@ Public Class LoginDistributoreStrategy
         prinevikSrv.Endpoint.Address = New System.ServiceModel.EndpointAddress(New Uri(My.Settings.WebServiceDNN))
 
         Dim esito As DnnService.MessageInfo
-        ' Service or network failures come out of Login as exceptions; nothing here catches them.
-        esito = prinevikSrv.Login(utente, password)
+        ' Service or network failures come out of Login as exceptions, after the channel is aborted.
+        Try
+            esito = prinevikSrv.Login(utente, password)
+            prinevikSrv.Close()
+        Catch
+            prinevikSrv.Abort()
+            Throw
+        End Try
 
         Return New MessageInfo(esito.Msg, esito.Iderr, esito.Retval)
     End Function

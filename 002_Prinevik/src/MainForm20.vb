@@ -105,8 +105,9 @@ Public Class MainForm20
 
     Private Sub bbiImpostazioni_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiImpostazioni.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        Dim dlg As New ImpostazioniDialog()
-        dlg.ShowDialog()
+        Using dlg As New ImpostazioniDialog()
+            dlg.ShowDialog()
+        End Using
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -141,6 +142,11 @@ Public Class MainForm20
             ' Compares dates only. A last sync at 23:59 yesterday still prompts at 00:01 today.
             If My.Settings.LastUpdated.Date < Now.Date Then
                 If TaskDialogHelper.ShowQuestionMessage("Vuoi aggiornare adesso i dati ?", Me) = TaskDialogCommonButtons.Yes Then
+                    ' As for Sincronizza: not while an order or customer form is open.
+                    If ordineForm.Visible OrElse ordiniForm.Visible OrElse clientiForm.Visible Then
+                        TaskDialogHelper.ShowInfoMessage("Prima di aggiornare devi chiudere tutte le schede ordini e clienti.", Me)
+                        Exit Sub
+                    End If
                     Me.Cursor = Cursors.WaitCursor
                     sincroForm.MdiParent = Me
                     sincroForm.Show()

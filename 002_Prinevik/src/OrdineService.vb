@@ -128,7 +128,7 @@ Public Class OrdineService
 				Dim allegatoXls = New DnnService.AllegatoDto()
 				allegatoXls.Content = exportedXlsStream.ToArray()
 				allegatoXls.Nome = subjectFileNamePdfAttachmentBase + ".xls"
-				allegatoXls.MimeType = "application/zip"
+				allegatoXls.MimeType = "application/vnd.ms-excel"
 
 				allegati.Add(allegatoXls)
 			End If

@@ -206,10 +206,10 @@ Public Class RigaInfo
             Dim retVal As Boolean?
             retVal = Me.Qta > Me.Giacenza
             ' Composite articles never raise the warning. Otherwise it is set when Qta exceeds
-            ' Giacenza.
+            ' Giacenza; a Giacenza never set raises none.
             retVal = If(Not Me.Composto, retVal, False)
 
-            Return retVal.Value
+            Return retVal.GetValueOrDefault()
 
         End Get
     End Property

@@ -180,7 +180,11 @@ Partial Public Class ordineForm
     End Sub
 
     Private Sub bwClienti_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwClienti.RunWorkerCompleted
-        ' Reading e.Result rethrows the exception if DoWork failed.
+        ' A failed load is shown, and the lookup stays disabled.
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         Me.SearchLookUpEditCliente.Properties.DataSource = e.Result
         Me.SearchLookUpEditCliente.Properties.DisplayMember = "RAG_SOC_CF"
         Me.SearchLookUpEditCliente.Properties.ValueMember = "COD_CF"

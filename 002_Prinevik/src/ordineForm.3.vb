@@ -8,6 +8,10 @@ Partial Public Class ordineForm
 #Region " Methods"
 
     Private Sub bwArticoli_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwArticoli.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         MostraListino(lkpListino, e.Result)
     End Sub
     
@@ -19,6 +23,10 @@ Partial Public Class ordineForm
     End Sub
 
     Private Sub bwPromo_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwPromo.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         MostraPromo(lkpPromo, e.Result)
     End Sub
 
@@ -163,7 +171,7 @@ Partial Public Class ordineForm
                 If Not txtEmailCC.Text.Length = 0 Then
                     Dim queryUpdate As New System.Text.StringBuilder
                     queryUpdate.Append("UPDATE CLIENTI ")
-                    queryUpdate.Append("SET EMAILCC=?")
+                    queryUpdate.Append("SET EMAILCC=? ")
                     queryUpdate.Append("WHERE COD_CF=?")
 
                     Dim cmd3 As New OleDb.OleDbCommand(queryUpdate.ToString, conn) With {
@@ -209,7 +217,7 @@ Partial Public Class ordineForm
             TaskDialogHelper.ShowInfoMessage("L'indirizzo email non è corretto.", Me)
             txtEmailCC.Focus()
             Return False
-        ElseIf String.IsNullOrEmpty(SearchLookUpEditCliente.EditValue.ToString) Then
+        ElseIf String.IsNullOrEmpty(CStr(SearchLookUpEditCliente.EditValue)) Then
             TabbedControlGroup1.SelectedTabPage = lcgCliente
             TaskDialogHelper.ShowInfoMessage("Cliente non selezionato.", Me)
             SearchLookUpEditCliente.Focus()
@@ -234,9 +242,9 @@ Partial Public Class ordineForm
     End Function
 
     Private Function ControllaQuantita() As Boolean
-        ' Only negative quantities block the save.
+        ' Quantities below 1 block the save.
         For Each riga As RigaInfo In righe
-            If riga.Qta < 0 Then
+            If riga.Qta < 1 Then
                 MsgBoxManager.ShowMessage(String.Format("Non è possibile inserire quantità minori di 1. Controlla l'articolo {0}", riga.CdArt), MessageBoxIcon.Exclamation, MessageBoxButtons.OK)
                 Return False
             End If
@@ -304,6 +312,16 @@ Partial Public Class ordineForm
     End Sub
 
     Private Sub bwDestinazioni_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwDestinazioni.RunWorkerCompleted
+        ' A customer chosen while this load ran gets its own list now.
+        If _ricaricaDestinazioni Then
+            _ricaricaDestinazioni = False
+            bwDestinazioni.RunWorkerAsync(Convert.ToString(SearchLookUpEditCliente.EditValue))
+            Exit Sub
+        End If
+        If e.Error IsNot Nothing Then
+            TaskDialogHelper.ShowErrorMessage(e.Error, Me)
+            Exit Sub
+        End If
         lkpDestinazioni.Properties.DataSource = e.Result
         lkpDestinazioni.Properties.DisplayMember = "DESCRIZIONE"
         lkpDestinazioni.Properties.ValueMember = "NUMDEST"
@@ -314,7 +332,7 @@ Partial Public Class ordineForm
         ' bwDestinazioni_DoWork exactly.
         lkpDestinazioni.EditValue = lkpDestinazioni.Properties.GetKeyValueByDisplayText("------- PREDEFINITA -------")
 
-        Dim codCliente As String = SearchLookUpEditCliente.EditValue.ToString()
+        Dim codCliente As String = Convert.ToString(SearchLookUpEditCliente.EditValue)
         ' The default destination is loaded explicitly after the list is bound.
         caricaDatiDestinazione(codCliente, "-1")
     End Sub
@@ -395,7 +413,7 @@ Partial Public Class ordineForm
 
     Private Sub lkpDestinazioni_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lkpDestinazioni.EditValueChanged
         Dim numDest As String = CStr(lkpDestinazioni.EditValue)
-        Dim codCliente As String = SearchLookUpEditCliente.EditValue.ToString()
+        Dim codCliente As String = Convert.ToString(SearchLookUpEditCliente.EditValue)
         caricaDatiDestinazione(codCliente, numDest)
     End Sub
 
@@ -439,7 +457,7 @@ Partial Public Class ordineForm
     Private Sub SearchLookUpEditCliente_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchLookUpEditCliente.EditValueChanged
         ' Changing customer clears the destination boxes and locks them until the destination list
         ' for that customer has loaded.
-        Dim cod_cliente As String = SearchLookUpEditCliente.EditValue.ToString
+        Dim cod_cliente As String = Convert.ToString(SearchLookUpEditCliente.EditValue)
 
         Dim cliente As ClienteInfo = ClienteService.GetCliente(cod_cliente)
 
@@ -459,8 +477,8 @@ Partial Public Class ordineForm
         visualizzaDatiDestinazioneMerce(Nothing)
         abilitaDatiDestinazioneMerce(False)
 
-        ' If a destination load is still running, no new one is started.
-        If Not bwDestinazioni.IsBusy Then bwDestinazioni.RunWorkerAsync(cliente.COD_CF)
+        ' If a destination load is still running, it starts again for this customer when it ends.
+        If bwDestinazioni.IsBusy Then _ricaricaDestinazioni = True Else bwDestinazioni.RunWorkerAsync(cliente.COD_CF)
     End Sub
 #End Region
 

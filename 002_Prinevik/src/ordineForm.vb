@@ -37,4 +37,8 @@ Partial Public Class ordineForm
     ''' Starts as False, since nothing in this declaration sets it.
     ''' </summary>
     Private _changed As Boolean
+    ''' <summary>
+    ''' Set when the customer changes while its destinations are still loading for the previous one.
+    ''' </summary>
+    Private _ricaricaDestinazioni As Boolean
 End Class

@@ -42,9 +42,9 @@ Partial Friend Class MyApplication
             ' "_prinevik.mdb". Two runs of this block within the same minute produce the same name.
             Dim copied As String = IO.Path.Combine(IO.Path.GetDirectoryName(DbFilePath), String.Format("{0}{1}{2}{3}{4}_prinevik.mdb", Now.Year, Now.Month.ToString("00"), Now.Day.ToString("00"), Now.Hour.ToString("00"), Now.Minute.ToString("00")))
             ' The copy is taken before CheckDatabaseVersion, so it holds the schema and data as
-            ' they were before any upgrade step. File.Copy without overwrite throws if a file with
-            ' this name already exists.
-            File.Copy(DbFilePath, copied)
+            ' they were before any upgrade step. A copy of this name from a run in the same minute
+            ' is kept as it is.
+            If Not File.Exists(copied) Then File.Copy(DbFilePath, copied)
             CheckDatabaseVersion()
             ' Settings.Upgrade copies values from the previous version's user settings over the
             ' current ones, so NeedUpgrade must be set after it; set before, it would be
