@@ -61,6 +61,16 @@ Public Class OrdineTests
     End Sub
 
     <Fact>
+    Public Sub AQuantityOfZeroTypedInTheGrid_IsRefusedAndBecomesOne()
+        Aggiungi("TASS08", "5")
+        Using answer As New DialogAnswer("OK")
+            _form.GridView1.SetRowCellValue(0, _form.GridView1.Columns("Qta"), "0")
+            Assert.Equal({"Non è possibile inserire quantità minori di 1"}, answer.Texts)
+        End Using
+        Assert.Equal(1, CInt(_form.GridView1.GetRowCellValue(0, "Qta")))
+    End Sub
+
+    <Fact>
     Public Sub ThePromotionDiscount_OutsideItsRangeIsRefused_InsideIsAppliedToItsLines()
         Aggiungi("VITE10", "20")
         Aggiungi("TASS08", "5")

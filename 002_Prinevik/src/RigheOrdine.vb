@@ -169,9 +169,9 @@ Friend Module RigheOrdine
         ' qta minima = 1
         If newValue < 1 Then
             ShowMessage("Non è possibile inserire quantità minori di 1", MessageBoxIcon.Warning, MessageBoxButtons.OK)
-            ' Writes back the positive value, e.g. -6 becomes 6. SetRowCellValue raises
-            ' CellValueChanged again, so the new value goes through the checks below.
-            view.SetRowCellValue(e.RowHandle, view.Columns("Qta"), Math.Abs(newValue).ToString)
+            ' Writes back the positive value, e.g. -6 becomes 6 and 0 becomes 1. SetRowCellValue
+            ' raises CellValueChanged again, so the new value goes through the checks below.
+            view.SetRowCellValue(e.RowHandle, view.Columns("Qta"), Math.Max(Math.Abs(newValue), 1).ToString)
             Exit Sub
         End If
 
