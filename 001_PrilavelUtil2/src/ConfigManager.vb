@@ -97,18 +97,8 @@ Public NotInheritable Class ConfigManager
 #Region " Property Let: Generic "
     Public Sub UpdateNode(ByVal Key As String, ByVal Value As String, ByVal Create As Boolean)
 
-        Dim doc As New XmlDocument
-        Dim xPathKey As String = XPATH_KEY_ADD_KEY
-
-        doc.Load(_configFile)
-
-        Dim appSettings As XmlNode = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
-        If appSettings Is Nothing Then
-            AddSection(APPSETTINGS_KEY)
-            doc.Load(_configFile)
-            appSettings = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
-        End If
-        Dim xmlNode As XmlNode = appSettings.SelectSingleNode(String.Format(xPathKey, Key))
+        ' GetNodeByKey adds a missing appSettings section; the node is saved with its own document.
+        Dim xmlNode As XmlNode = GetNodeByKey(Key)
 
         If xmlNode Is Nothing Then
             If Create = True Then
@@ -118,7 +108,7 @@ Public NotInheritable Class ConfigManager
             End If
         Else
             xmlNode.Attributes.Item(1).Value = Value
-            doc.Save(_configFile)
+            xmlNode.OwnerDocument.Save(_configFile)
         End If
 
     End Sub

@@ -142,16 +142,8 @@ Public Class MainForm20
             ' Compares dates only. A last sync at 23:59 yesterday still prompts at 00:01 today.
             If My.Settings.LastUpdated.Date < Now.Date Then
                 If TaskDialogHelper.ShowQuestionMessage("Vuoi aggiornare adesso i dati ?", Me) = TaskDialogCommonButtons.Yes Then
-                    ' As for Sincronizza: not while an order or customer form is open.
-                    If ordineForm.Visible OrElse ordiniForm.Visible OrElse clientiForm.Visible Then
-                        TaskDialogHelper.ShowInfoMessage("Prima di aggiornare devi chiudere tutte le schede ordini e clienti.", Me)
-                        Exit Sub
-                    End If
-                    Me.Cursor = Cursors.WaitCursor
-                    sincroForm.MdiParent = Me
-                    sincroForm.Show()
-                    sincroForm.BringToFront()
-                    Me.Cursor = Cursors.Arrow
+                    ' As Sincronizza, which refuses while an order or customer form is open.
+                    bbiSincronizza.PerformClick()
                 End If
             End If
         End If
