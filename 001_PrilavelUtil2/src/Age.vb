@@ -33,36 +33,36 @@ Public Class Age
     ''' <remarks>Calcolo senza AddMonths, basato su AsOf e quindi configurabile (c'è quindi una data limite)</remarks>
     Public Shared Function GetAge(ByVal birthDate As Date, Optional ByVal AsOf As Date = #1/1/1700#) As Eta
 
-        Dim bdy As Integer
-        Dim add, bdd As Long
-        Dim adm, bdm As Integer
+        Dim years As Integer
+        Dim birthDay, asOfDay As Long
+        Dim birthMonth, asOfMonth As Integer
 
         ' nel caso non venga specificata una data di riferimento usa quella attuale
         If AsOf = #1/1/1700# Then AsOf = Date.Now()
 
         'gg
-        add = DatePart(DateInterval.Day, birthDate)
-        bdd = DatePart(DateInterval.Day, AsOf)
+        birthDay = DatePart(DateInterval.Day, birthDate)
+        asOfDay = DatePart(DateInterval.Day, AsOf)
         'mm
-        adm = DatePart(DateInterval.Month, birthDate)
-        bdm = DatePart(DateInterval.Month, AsOf)
+        birthMonth = DatePart(DateInterval.Month, birthDate)
+        asOfMonth = DatePart(DateInterval.Month, AsOf)
 
-        Dim minDiff As Long
-        minDiff = DateDiff(DateInterval.Month, birthDate, AsOf)
+        Dim monthDiff As Long
+        monthDiff = DateDiff(DateInterval.Month, birthDate, AsOf)
 
         'calcolo l'eta in decimal 
         Dim age As Decimal
-        age = minDiff / 12
+        age = monthDiff / 12
 
         ' Gets age in years after decimal point removed
         '----------------------------------------------
-        bdy = Convert.ToInt32(Math.Floor(age))
+        years = Convert.ToInt32(Math.Floor(age))
 
         ' Adjust age if BirthDate has not occurred yet this year
         '-------------------------------------------------------
-        If adm = bdm Then
-            If bdd < add Then
-                bdy = bdy - 1
+        If birthMonth = asOfMonth Then
+            If asOfDay < birthDay Then
+                years = years - 1
             End If
         End If
 
@@ -77,7 +77,7 @@ Public Class Age
 
         If totMonth < 0 Then totMonth = totMonth + 1
 
-        GetAge.Anni = bdy
+        GetAge.Anni = years
         GetAge.Mesi = CType(totMonth Mod 12, Integer)
         GetAge.Giorni = 0
     End Function
@@ -98,19 +98,19 @@ Public Class Age
 
     Public Shared Function AgeMonths(ByVal StartDate As DateTime) As Integer
         ' La Funzione Calcola l'Età in Mesi per un solo bimbo (non ci sono date di riferimento)
-        Dim minDiff As Long
-        minDiff = DateDiff("m", StartDate, Now())
+        Dim monthDiff As Long
+        monthDiff = DateDiff("m", StartDate, Now())
 
         '' Handle special case where the DAY of the month plays a role
         If DatePart("d", StartDate) > DatePart("d", Now()) Then
-            minDiff = minDiff - 1
+            monthDiff = monthDiff - 1
         End If
 
         ' Handle cases across the end of the year
-        If minDiff < 0 Then minDiff = minDiff + 1
+        If monthDiff < 0 Then monthDiff = monthDiff + 1
 
         ' Grab only the part that represents full months since the last full year mark
-        AgeMonths = CType(minDiff Mod 12, Integer)
+        AgeMonths = CType(monthDiff Mod 12, Integer)
     End Function
 
     ''' <summary>
