@@ -14,13 +14,12 @@ Public NotInheritable Class ConfigManager
 #End Region
 
     Private _configFile As String
-    Dim ad As AppDomain = AppDomain.CurrentDomain
 
 #Region " Constructors "
     Public Sub New()
 
         ' live config file
-        _configFile = ad.SetupInformation.ConfigurationFile
+        _configFile = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
 
     End Sub
 
@@ -74,18 +73,17 @@ Public NotInheritable Class ConfigManager
     Private Function GetNodeByKey(ByVal Key As String) As XmlNode
 
         Dim doc As New XmlDocument
-        Dim xPathKey As String = XPATH_KEY_ADD_KEY
 
         doc.Load(_configFile)
 
-        Dim appSettings As XmlNode = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
+        Dim appSettings As XmlNode = doc.SelectSingleNode(APPSETTINGS_ELEMENT)
         If appSettings Is Nothing Then
             AddSection(APPSETTINGS_KEY)
             doc.Load(_configFile)
-            appSettings = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
+            appSettings = doc.SelectSingleNode(APPSETTINGS_ELEMENT)
         End If
 
-        Dim xmlNode As XmlNode = appSettings.SelectSingleNode(String.Format(xPathKey, Key))
+        Dim xmlNode As XmlNode = appSettings.SelectSingleNode(String.Format(XPATH_KEY_ADD_KEY, Key))
         Return xmlNode
 
     End Function
@@ -125,9 +123,9 @@ Public NotInheritable Class ConfigManager
         doc.Load(_configFile)
 
         ' attappino qui per definire subito dove lavoro.
-        Dim appSettings As XmlNode = doc.SelectSingleNode(Me.APPSETTINGS_ELEMENT)
+        Dim appSettings As XmlNode = doc.SelectSingleNode(APPSETTINGS_ELEMENT)
 
-        xmlElement = doc.CreateElement(Me.NEWELEMENT)
+        xmlElement = doc.CreateElement(NEWELEMENT)
 
         attr = doc.CreateAttribute("key")
         attr.Value = Key
@@ -145,10 +143,10 @@ Public NotInheritable Class ConfigManager
         Dim doc As New XmlDocument
         doc.Load(_configFile)
 
-        Dim root As XmlNode = doc.SelectSingleNode(Me.APPSETTINGS_NODE)
+        Dim root As XmlNode = doc.SelectSingleNode(APPSETTINGS_NODE)
         Dim xmlElement As XmlElement
 
-        xmlElement = doc.CreateElement(Me.APPSETTINGS_KEY)
+        xmlElement = doc.CreateElement(APPSETTINGS_KEY)
 
         root.AppendChild(xmlElement)
         doc.Save(_configFile)
