@@ -68,8 +68,6 @@ Public NotInheritable Class MsgBoxManager
     ''' </summary>
     Public Shared Function ShowMessage(ByVal Messaggio As msgToShow) As System.Windows.Forms.DialogResult
 
-        Dim msgQUIT As DialogResult
-
         Select Case Messaggio
 
                 'msgbox con sola notifica all'utente
@@ -83,24 +81,20 @@ Public NotInheritable Class MsgBoxManager
                                 MSGBOX_MISSDATA_BTN, MSGBOX_MISSDATA_ICO)
             Case msgToShow.SaveData 'vuoi salvare le modifiche ?
                 'creazione msgbox personalizz. e mostramento all'utente
-                msgQUIT = MessageBox.Show(MSGBOX_SAVEDATA_MSG, _
+                Return MessageBox.Show(MSGBOX_SAVEDATA_MSG, _
                     MSGBOX_SAVEDATA_CAP, MSGBOX_SAVEDATA_BTN, MSGBOX_SAVEDATA_ICO)
-                Return msgQUIT
             Case msgToShow.DeleteData 'confermi la rimozione ?
                 'creazione msgbox personalizz. e mostramento all'utente
-                msgQUIT = MessageBox.Show(MSGBOX_DELDATA_MSG & " ?", _
+                Return MessageBox.Show(MSGBOX_DELDATA_MSG & " ?", _
                     MSGBOX_DELDATA_CAP, MSGBOX_DELDATA_BTN, MSGBOX_DELDATA_ICO)
-                Return msgQUIT
             Case msgToShow.ProcOK ' procedura andata a buon fine
                 'creazione msgbox personalizz. e mostramento all'utente
-                msgQUIT = MessageBox.Show(MSGBOX_PROCOK_MSG, MSGBOX_PROCOK_CAP, _
+                Return MessageBox.Show(MSGBOX_PROCOK_MSG, MSGBOX_PROCOK_CAP, _
                                 MSGBOX_PROCOK_BTN, MSGBOX_PROCOK_ICO)
-                Return msgQUIT
             Case msgToShow.ExitApp 'uscire dal programma ?
                 'creazione msgbox personalizz. e mostramento all'utente
-                msgQUIT = MessageBox.Show(MSGBOX_EXITAPP_MSG, _
+                Return MessageBox.Show(MSGBOX_EXITAPP_MSG, _
                     MSGBOX_EXITAPP_CAP, MSGBOX_EXITAPP_BTN, MSGBOX_EXITAPP_ICO)
-                Return msgQUIT
 
         End Select
 
@@ -117,11 +111,9 @@ Public NotInheritable Class MsgBoxManager
         Select Case Messaggio
             Case msgToShow.DeleteData
 
-                Dim msgQUIT As System.Windows.Forms.DialogResult
-                msgQUIT = MessageBox.Show(MSGBOX_DELDATA_MSG & Nota & " ?", _
+                Return MessageBox.Show(MSGBOX_DELDATA_MSG & Nota & " ?", _
                                           MSGBOX_DELDATA_CAP, _
                                           MSGBOX_DELDATA_BTN, MSGBOX_DELDATA_ICO)
-                Return msgQUIT
 
         End Select
     End Function
@@ -131,8 +123,7 @@ Public NotInheritable Class MsgBoxManager
                                     As System.Windows.Forms.DialogResult
         ' The caption is always "Informazione". This method takes the icon before the buttons,
         ' while MessageBox.Show takes the buttons before the icon.
-        Dim msgQUIT As DialogResult = MessageBox.Show(CustomMsg, MSGBOX_CUSTOM_CAP, Pulsanti, IconToShow)
-        Return msgQUIT
+        Return MessageBox.Show(CustomMsg, MSGBOX_CUSTOM_CAP, Pulsanti, IconToShow)
     End Function
 
     ''' <summary>
