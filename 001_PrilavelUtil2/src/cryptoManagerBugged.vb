@@ -169,7 +169,7 @@ Public Class CryptoManagerBugged
         ' Convert the string to a byte array
         Me.__Password = Encoding.UTF8.GetBytes(theKey)
 
-        ' A random salt, then the key derived from it    ----- (2)
+        ' A random salt, then the key derived from it
         Using rng As RandomNumberGenerator = RandomNumberGenerator.Create()
             rng.GetBytes(Me.__Salt)
         End Using
