@@ -1,5 +1,4 @@
 Imports PrilavelUtil2
-Imports PrilavelUtil2.Utility
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Repository
 Imports System.ComponentModel

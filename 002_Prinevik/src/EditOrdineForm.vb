@@ -4,7 +4,7 @@ Imports DevExpress.XtraGrid
 Imports System.Data.SqlClient
 Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.XtraEditors
-Imports Prinevik.PrilavelUtils
+Imports PrilavelUtil2
 
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
-Imports PrilavelUtil
+Imports PrilavelUtil2
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ordineForm
