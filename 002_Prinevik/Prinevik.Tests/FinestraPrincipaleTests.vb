@@ -37,7 +37,7 @@ Public Class FinestraPrincipaleTests
     <Fact>
     Public Sub About_ShowsTheProductVersionCopyrightAndDescription()
         Using form = Apri(), answer As New DialogAnswer("&OK")
-            form.bbiAboout.PerformClick()
+            form.bbiAbout.PerformClick()
             Assert.Equal({"Prinevik", "Versione 2.5.6.0", "Copyright © Bridevik 2026", "Bridevik", "Ordini online per agenti e distributori Bridevik."},
                          answer.Texts.Single.Split(ChrW(10)))
         End Using

@@ -77,11 +77,11 @@ Public Class OrdineTests
         _form.lkpPromo.EditValue = 1
         _form.txtScExtra.EditValue = 0.2D
         Using answer As New DialogAnswer("OK")
-            Premi(_form.btnExtra10)
+            Premi(_form.btnApplicaPromo)
             Assert.StartsWith("Lo sconto consentito per la promozione Natale", answer.Texts.Single)
         End Using
         _form.txtScExtra.EditValue = 0.1D
-        Premi(_form.btnExtra10)
+        Premi(_form.btnApplicaPromo)
         Assert.Equal({0D, 0.1D}, Enumerable.Range(0, 2).Select(Function(i) CDec(_form.GridView1.GetRowCellValue(i, "Sconto2"))))
     End Sub
 

@@ -26,8 +26,8 @@ Partial Class EditOrdineForm
     Friend WithEvents txtNumero As System.Windows.Forms.TextBox
     Friend WithEvents txtCitta As System.Windows.Forms.TextBox
     Friend WithEvents txtIndirizzo As System.Windows.Forms.TextBox
-    Friend WithEvents btnExtra5 As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btnExtra10 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnExtraValore As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnApplicaPromo As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnAdd As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents gcOrdine As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView

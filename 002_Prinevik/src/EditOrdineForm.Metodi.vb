@@ -143,28 +143,28 @@ Partial Public Class EditOrdineForm
         lkpDestinazioni.EditValue = lkpDestinazioni.Properties.GetKeyValueByDisplayText(_descrDestinazione)
 
         'gestione destinazioni su righe
-        Dim _seReadOnly As Boolean : _seReadOnly = False
-        Dim _seInvalid As Boolean : _seInvalid = False
+        Dim _seEvidenziare As Boolean : _seEvidenziare = False
+        Dim _seAbilitareInput As Boolean : _seAbilitareInput = False
 
         ' Only the new destination (0) highlights the carrier and unlocks the address boxes. Both
         ' -1 and real destinations leave them plain and locked.
         If _numDestinazione = "0" Then
-            _seReadOnly = True
-            _seInvalid = True
+            _seEvidenziare = True
+            _seAbilitareInput = True
         ElseIf _numDestinazione = "-1" Then
-            _seReadOnly = False
-            _seInvalid = False
+            _seEvidenziare = False
+            _seAbilitareInput = False
         Else
-            _seReadOnly = False
-            _seInvalid = False
+            _seEvidenziare = False
+            _seAbilitareInput = False
         End If
 
         ' Setting EditValue above fires EditValueChanged, which runs caricaDatiDestinazione first.
         ' These calls then repaint labels and address from the order's own data.
-        visualizzadatiVettorePorto(_objOrdine.Cliente.RAGSOC_VETT, _objOrdine.Cliente.DES_TIPO_PORTO, _seReadOnly)
+        visualizzadatiVettorePorto(_objOrdine.Cliente.RAGSOC_VETT, _objOrdine.Cliente.DES_TIPO_PORTO, _seEvidenziare)
         visualizzaDatiDestinazioneMerce(_objOrdine.Destinazione)
 
-        abilitaDatiDestinazioneMerce(_seInvalid)
+        abilitaDatiDestinazioneMerce(_seAbilitareInput)
     End Sub
 
     ''' <summary>
@@ -232,17 +232,15 @@ Partial Public Class EditOrdineForm
 
         Dim _objDest As New DestinazioneInfo()
 
-        Dim _seReadOnly As Boolean : _seReadOnly = False
-        Dim _seInvalidDatiDestinazione As Boolean : _seInvalidDatiDestinazione = False
-        ' _tipoPorto holds the carrier and _vettorePorto the freight terms. The call below passes
-        ' them in that order, so each label still gets the right text.
+        Dim _seEvidenziare As Boolean : _seEvidenziare = False
+        Dim _seAbilitareInput As Boolean : _seAbilitareInput = False
+        Dim _vettore As String : _vettore = ""
         Dim _tipoPorto As String : _tipoPorto = ""
-        Dim _vettorePorto As String : _vettorePorto = ""
 
         ' A new destination starts from an empty DestinazioneInfo for the user to fill in.
         If numDest = "0" Then
-            _vettorePorto = "FRANCO CON ADDEBITO" : _tipoPorto = "BRT"
-            _seReadOnly = True : _seInvalidDatiDestinazione = True
+            _tipoPorto = "FRANCO CON ADDEBITO" : _vettore = "BRT"
+            _seEvidenziare = True : _seAbilitareInput = True
         ElseIf numDest = "-1" Then
             Dim _listOfDestinazioni As List(Of DestinazioneInfo) : _listOfDestinazioni = DestinazioneService.GetDestinazioni(codCliente)
 
@@ -264,19 +262,19 @@ Partial Public Class EditOrdineForm
                 _objDest.PROVINCIA = _objCliente.PROVINCIA_DEST_MERCE
             End If
 
-            _vettorePorto = _objCliente.DES_TIPO_PORTO : _tipoPorto = _objCliente.RAGSOC_VETT
-            _seReadOnly = False : _seInvalidDatiDestinazione = False
+            _tipoPorto = _objCliente.DES_TIPO_PORTO : _vettore = _objCliente.RAGSOC_VETT
+            _seEvidenziare = False : _seAbilitareInput = False
         Else
             _objDest = DestinazioneService.GetDestinazione(codCliente, numDest)
 
-            _vettorePorto = _objCliente.DES_TIPO_PORTO : _tipoPorto = _objCliente.RAGSOC_VETT
-            _seReadOnly = False : _seInvalidDatiDestinazione = False
+            _tipoPorto = _objCliente.DES_TIPO_PORTO : _vettore = _objCliente.RAGSOC_VETT
+            _seEvidenziare = False : _seAbilitareInput = False
         End If
 
-        visualizzadatiVettorePorto(_tipoPorto, _vettorePorto, _seReadOnly)
+        visualizzadatiVettorePorto(_vettore, _tipoPorto, _seEvidenziare)
         visualizzaDatiDestinazioneMerce(_objDest)
 
-        abilitaDatiDestinazioneMerce(_seInvalidDatiDestinazione)
+        abilitaDatiDestinazioneMerce(_seAbilitareInput)
 
     End Sub
 

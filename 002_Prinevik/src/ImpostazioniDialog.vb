@@ -22,18 +22,17 @@ Public Class ImpostazioniDialog
             chkInviaOrdineAdAgente.Checked = My.Settings.InviaOrdineAdAgente
             txtEmailAgente.Text = My.Settings.emailAgente
 
-            Dim x = ClienteService.GetCliente("-1")
-            txtRag1.Text = x.RAG_SOC_CF
-            txtRag2.Text = x.RAG_SOC_CF_INT
-            txtIndirizzo.Text = x.INDI_CF
-            txtCap.Text = x.CAP_CF
-            txtComune.Text = x.COMUNE_CF
-            txtProv.Text = x.PROVINCIA_CF
-            txtTelefono.Text = x.TEL_CF
-            txtFax.Text = x.FAX_CF
-            txtEmail.Text = x.E_MAIL_CF
-            txtPIVA.Text = x.P_IVA_CF
-            x = Nothing
+            Dim cliente = ClienteService.GetCliente("-1")
+            txtRag1.Text = cliente.RAG_SOC_CF
+            txtRag2.Text = cliente.RAG_SOC_CF_INT
+            txtIndirizzo.Text = cliente.INDI_CF
+            txtCap.Text = cliente.CAP_CF
+            txtComune.Text = cliente.COMUNE_CF
+            txtProv.Text = cliente.PROVINCIA_CF
+            txtTelefono.Text = cliente.TEL_CF
+            txtFax.Text = cliente.FAX_CF
+            txtEmail.Text = cliente.E_MAIL_CF
+            txtPIVA.Text = cliente.P_IVA_CF
 
             txtPrinevikDbPath.Text = My.Application.DbFilePath
             txtPrinevikPath.Text = Application.StartupPath
@@ -150,19 +149,19 @@ Public Class ImpostazioniDialog
                 Exit Sub
             End If
 
-            Dim dnn As New EmailMessageDto
-            dnn.From = txtEmailFrom.Text
-            dnn.[To] = New ArrayOfString() From {txtEmailFrom.Text}
+            Dim email As New EmailMessageDto
+            email.From = txtEmailFrom.Text
+            email.[To] = New ArrayOfString() From {txtEmailFrom.Text}
             Dim answer = MessageBox.Show("Vuoi effettuare il test anche nei confronti di Bridevik (scelta consigliata)?", "Test invio email", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If answer = DialogResult.Yes Then
-                dnn.Cc = New ArrayOfString() From {"ordini@bridevik.example"}
+                email.Cc = New ArrayOfString() From {"ordini@bridevik.example"}
             End If
 
-            dnn.Subject = "Test di invio mail da PRINEVIK"
-            dnn.Body = "Se ricevi questa mail il test ha funzionato correttamente."
+            email.Subject = "Test di invio mail da PRINEVIK"
+            email.Body = "Se ricevi questa mail il test ha funzionato correttamente."
 
             Me.Cursor = Cursors.WaitCursor
-            Dim esito = PrinevikServiceFactory.CreaDnnService().AddEmailMessage(dnn)
+            Dim esito = PrinevikServiceFactory.CreaDnnService().AddEmailMessage(email)
             If esito.Success Then
                 MessageBox.Show("Il test è stato eseguito correttamente.", "Test invio email", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else

@@ -28,7 +28,7 @@ Partial Class MainForm20
         Me.bbiClientiElenco = New DevExpress.XtraBars.BarButtonItem()
         Me.bbiSincronizza = New DevExpress.XtraBars.BarButtonItem()
         Me.bbiImpostazioni = New DevExpress.XtraBars.BarButtonItem()
-        Me.bbiAboout = New DevExpress.XtraBars.BarButtonItem()
+        Me.bbiAbout = New DevExpress.XtraBars.BarButtonItem()
         Me.bbiEsci = New DevExpress.XtraBars.BarButtonItem()
         Me.bbiHelp = New DevExpress.XtraBars.BarButtonItem()
         Me.bbiHome = New DevExpress.XtraBars.BarButtonItem()
@@ -61,13 +61,13 @@ Partial Class MainForm20
         Me.RibbonControl.ExpandCollapseItem.Id = 0
         Me.RibbonControl.ExpandCollapseItem.Name = ""
         Me.RibbonControl.Images = Me.ic16
-        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.RibbonControl.ExpandCollapseItem, Me.bbiNuovoOrdine, Me.bbiOrdiniElenco, Me.bbiClientiElenco, Me.bbiSincronizza, Me.bbiImpostazioni, Me.bbiAboout, Me.bbiEsci, Me.bbiHelp, Me.bbiHome, Me.bsiVersione, Me.bsiUpdated, Me.bsiAutoUpdates, Me.bbiUpdate})
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.RibbonControl.ExpandCollapseItem, Me.bbiNuovoOrdine, Me.bbiOrdiniElenco, Me.bbiClientiElenco, Me.bbiSincronizza, Me.bbiImpostazioni, Me.bbiAbout, Me.bbiEsci, Me.bbiHelp, Me.bbiHome, Me.bsiVersione, Me.bsiUpdated, Me.bsiAutoUpdates, Me.bbiUpdate})
         Me.RibbonControl.LargeImages = Me.ic32
         Me.RibbonControl.Location = New System.Drawing.Point(0, 0)
         Me.RibbonControl.MaxItemId = 14
         Me.RibbonControl.MdiMergeStyle = DevExpress.XtraBars.Ribbon.RibbonMdiMergeStyle.Always
         Me.RibbonControl.Name = "RibbonControl"
-        Me.RibbonControl.PageHeaderItemLinks.Add(Me.bbiAboout)
+        Me.RibbonControl.PageHeaderItemLinks.Add(Me.bbiAbout)
         Me.RibbonControl.Pages.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPage() {Me.RibbonPage1})
         Me.RibbonControl.RibbonStyle = DevExpress.XtraBars.Ribbon.RibbonControlStyle.Office2007
         Me.RibbonControl.ShowToolbarCustomizeItem = False
@@ -122,12 +122,12 @@ Partial Class MainForm20
         Me.bbiImpostazioni.LargeImageIndex = 10
         Me.bbiImpostazioni.Name = "bbiImpostazioni"
         '
-        'bbiAboout
+        'bbiAbout
         '
-        Me.bbiAboout.Caption = "About"
-        Me.bbiAboout.Id = 6
-        Me.bbiAboout.ImageIndex = 2
-        Me.bbiAboout.Name = "bbiAboout"
+        Me.bbiAbout.Caption = "About"
+        Me.bbiAbout.Id = 6
+        Me.bbiAbout.ImageIndex = 2
+        Me.bbiAbout.Name = "bbiAbout"
         '
         'bbiEsci
         '
@@ -299,7 +299,7 @@ Partial Class MainForm20
     Friend WithEvents bbiSincronizza As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiImpostazioni As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ic16 As DevExpress.Utils.ImageCollection
-    Friend WithEvents bbiAboout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiAbout As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
     Friend WithEvents XtraTabbedMdiManager1 As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
     Friend WithEvents bbiEsci As DevExpress.XtraBars.BarButtonItem

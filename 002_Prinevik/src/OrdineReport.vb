@@ -1,5 +1,5 @@
 ' The order as printed and attached to the e-mails: header, customer, destination, notes and lines
-' of a StampaOrdineInfo, which CreaOrdinePDF binds to BindingSource1.
+' of a StampaOrdineInfo, which CreaOrdinePdf binds to BindingSource1.
 Public Class OrdineReport
 
 End Class

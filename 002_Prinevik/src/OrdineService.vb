@@ -71,8 +71,8 @@ Public Class OrdineService
 			' * : " > < | /, not a device name such as PRN, AUX, NUL, CON, COMn or LPTn, and not
 			' starting with a dot. On failure only Numero is used and it is not checked again. For
 			' example, "A/B SRL_12" becomes "12", so the attachment is "12.pdf".
-			Dim EmailRegex = New Regex("^(?!^(PRN|AUX|CLOCK\$|NUL|CON|COM\d|LPT\d|\..*)(\..+)?$)[^\x00-\x1f\\?*:\""><|/]+$")
-			Dim match As Match = EmailRegex.Match(subjectFileNamePdfAttachmentBase)
+			Dim nomeFileRegex = New Regex("^(?!^(PRN|AUX|CLOCK\$|NUL|CON|COM\d|LPT\d|\..*)(\..+)?$)[^\x00-\x1f\\?*:\""><|/]+$")
+			Dim match As Match = nomeFileRegex.Match(subjectFileNamePdfAttachmentBase)
 			If Not match.Success Then
 				'METODO SBRICCICO: prova  se nome file non valido: rimappa a numero e se non è valido allora accetta fault
 				subjectFileNamePdfAttachmentBase = objOrdine.Numero
@@ -204,29 +204,29 @@ Public Class OrdineService
 				End If
 
 				For Each rigainfo In objOrdineBrideVik.Righe
-					Dim ordine = New RigaOrdineTargetV4
-					ordine.COD_CF = objOrdine.Cliente.COD_CF
-					ordine.COD_ART = rigainfo.CdArt
-					ordine.QUANT_RIGA = rigainfo.Qta
+					Dim rigaTarget = New RigaOrdineTargetV4
+					rigaTarget.COD_CF = objOrdine.Cliente.COD_CF
+					rigaTarget.COD_ART = rigainfo.CdArt
+					rigaTarget.QUANT_RIGA = rigainfo.Qta
 					' Only Sconto2 is sent, and it is scaled to a percentage: a stored 0.15 goes
 					' out as 15.
-					ordine.SCONTO = rigainfo.Sconto2 * 100
-					ordine.NOTE_INT = String.Empty
-					ordine.NUM_ORDINE_CLIENTE = objOrdineBrideVik.Numero
-					ordine.DATA_ORDINE_CLIENTE = objOrdineBrideVik.DataOrdine
-					ordine.DATA_CONSEGNA = objOrdineBrideVik.Consegna
+					rigaTarget.SCONTO = rigainfo.Sconto2 * 100
+					rigaTarget.NOTE_INT = String.Empty
+					rigaTarget.NUM_ORDINE_CLIENTE = objOrdineBrideVik.Numero
+					rigaTarget.DATA_ORDINE_CLIENTE = objOrdineBrideVik.DataOrdine
+					rigaTarget.DATA_CONSEGNA = objOrdineBrideVik.Consegna
 					' With an empty subjectIfOper this gives "[S-42]" for order 42. For an agent
 					' user whose name is "op1" it gives "[S-op1-42]".
-					ordine.RIFERIMENTO = String.Format("[S{0}-{1}]", subjectIfOper, objOrdineBrideVik.IdOrdine)
-					ordine.NUMDESTINAZIONE = NUMDESTINAZIONE
-					ordine.DESCRIZIONEDESTINAZIONEMERCE = DESCRIZIONEDESTINAZIONEMERCE
-					ordine.DESTINAZIONEMERCECAP = DESTINAZIONEMERCECAP
-					ordine.DESTINAZIONEMERCECOMUNE = DESTINAZIONEMERCECOMUNE
-					ordine.DESTINAZIONEMERCEINDIRIZZO = DESTINAZIONEMERCEINDIRIZZO
-					ordine.DESTINAZIONEMERCEPROVINCIA = DESTINAZIONEMERCEPROVINCIA
-					ordine.RIFERIMENTO_DEST_MERCE = RIFERIMENTO_DEST_MERCE
+					rigaTarget.RIFERIMENTO = String.Format("[S{0}-{1}]", subjectIfOper, objOrdineBrideVik.IdOrdine)
+					rigaTarget.NUMDESTINAZIONE = NUMDESTINAZIONE
+					rigaTarget.DESCRIZIONEDESTINAZIONEMERCE = DESCRIZIONEDESTINAZIONEMERCE
+					rigaTarget.DESTINAZIONEMERCECAP = DESTINAZIONEMERCECAP
+					rigaTarget.DESTINAZIONEMERCECOMUNE = DESTINAZIONEMERCECOMUNE
+					rigaTarget.DESTINAZIONEMERCEINDIRIZZO = DESTINAZIONEMERCEINDIRIZZO
+					rigaTarget.DESTINAZIONEMERCEPROVINCIA = DESTINAZIONEMERCEPROVINCIA
+					rigaTarget.RIFERIMENTO_DEST_MERCE = RIFERIMENTO_DEST_MERCE
 
-					ordiniLst.Add(ordine)
+					ordiniLst.Add(rigaTarget)
 				Next
 				Dim msg = services.NuovoOrdine_V4(ordiniLst.ToArray())
 
@@ -258,7 +258,7 @@ Public Class OrdineService
 															ByVal descDestMerce As String, ByVal indiMerce As String,
 															ByVal capMerce As String, ByVal comuneMerce As String,
 															ByVal provMerce As String, ByVal riferimentoDestMerce As String) As DestinazioneInfo
-		Dim destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio As New DestinazioneInfo
+		Dim destinazionePerInvio As New DestinazioneInfo
 
 		'1	Privata di nostra competenza	Da codificare in inserimento nuovo record toglie dal campo note del cliente la dicitura e la codifica  ASR
 		'-1	Privata (già inserita)	Dest codificata alternativa che ha in testa ASR	La codifica durante l' inserimento. In senso inverso la decodifica e la inserisce nel buffer per il PDF
@@ -270,13 +270,13 @@ Public Class OrdineService
 			'la dest di tipo merce come può essere descritta?
 			'Come numdest 0
 
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.NUMDEST = 0
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.DESCRIZIONE = descDestMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.INDIRIZZO = indiMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.CAP = capMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.COMUNE = comuneMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.PROVINCIA = provMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.DESTINAZIONEALTERNATIVA_RIFDESTMERCE = riferimentoDestMerce
+			destinazionePerInvio.NUMDEST = 0
+			destinazionePerInvio.DESCRIZIONE = descDestMerce
+			destinazionePerInvio.INDIRIZZO = indiMerce
+			destinazionePerInvio.CAP = capMerce
+			destinazionePerInvio.COMUNE = comuneMerce
+			destinazionePerInvio.PROVINCIA = provMerce
+			destinazionePerInvio.DESTINAZIONEALTERNATIVA_RIFDESTMERCE = riferimentoDestMerce
 
 		ElseIf numDest = -1 Then
 
@@ -284,11 +284,11 @@ Public Class OrdineService
 				' privata di nostra competenza da codificare in inserimento nuova
 				' toglie dal campo note il testo e lo codifica  ASR
 
-				destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio = Nothing
+				destinazionePerInvio = Nothing
 
 			Else
 
-				destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio = DestinazioneInfo.GetDestinazionePredefinita(objCliente)
+				destinazionePerInvio = DestinazioneInfo.GetDestinazionePredefinita(objCliente)
 
 
 			End If
@@ -296,17 +296,17 @@ Public Class OrdineService
 		Else
 
 			' normali
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.NUMDEST = numDest
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.DESCRIZIONE = descDestMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.INDIRIZZO = indiMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.CAP = capMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.COMUNE = comuneMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.PROVINCIA = provMerce
-			destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio.DESTINAZIONEALTERNATIVA_RIFDESTMERCE = riferimentoDestMerce
+			destinazionePerInvio.NUMDEST = numDest
+			destinazionePerInvio.DESCRIZIONE = descDestMerce
+			destinazionePerInvio.INDIRIZZO = indiMerce
+			destinazionePerInvio.CAP = capMerce
+			destinazionePerInvio.COMUNE = comuneMerce
+			destinazionePerInvio.PROVINCIA = provMerce
+			destinazionePerInvio.DESTINAZIONEALTERNATIVA_RIFDESTMERCE = riferimentoDestMerce
 
 		End If
 
-		Return destinazioneCodificataPerInvio_DestinazioneACodificarePerInvio
+		Return destinazionePerInvio
 
 	End Function
 
@@ -606,7 +606,7 @@ Public Class OrdineService
 
 	End Sub
 
-	Public Shared Function CreaOrdinePDF(ByVal idOrdine As Integer) As OrdineReport
+	Public Shared Function CreaOrdinePdf(ByVal idOrdine As Integer) As OrdineReport
 
 		Dim srcStampa As New StampaOrdineInfo(idOrdine)
 		Dim report As New OrdineReport

@@ -2,17 +2,17 @@ Public Class TemplateForm20
     ''' <summary>
     ''' Set True by any watched change; setting HasChanged resets it.
     ''' </summary>
-    Protected j As Boolean = False
+    Protected _hasChanged As Boolean = False
 
     ''' <summary>
     ''' True once a watched control has changed; a form that saves its changes sets it back to False.
     ''' </summary>
     Protected Property HasChanged As Boolean
         Get
-            Return j
+            Return _hasChanged
         End Get
         Set(value As Boolean)
-            j = value
+            _hasChanged = value
         End Set
     End Property
 
@@ -46,7 +46,7 @@ Public Class TemplateForm20
     End Sub
 
     Private Sub Modificato(ByVal sender As Object, ByVal e As EventArgs)
-        j = True
+        _hasChanged = True
 
     End Sub
 End Class

@@ -24,8 +24,8 @@ Partial Class ordineForm
     Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
     Friend WithEvents GridColumn8 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents btnExtra5 As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btnExtra10 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnExtraValore As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnApplicaPromo As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents txtNumero As System.Windows.Forms.TextBox
     Friend WithEvents lblDitta2 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblDitta As DevExpress.XtraEditors.LabelControl

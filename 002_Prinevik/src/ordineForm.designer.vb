@@ -50,8 +50,8 @@ Partial Class ordineForm
         Me.lblDitta2 = New DevExpress.XtraEditors.LabelControl
         Me.lblDitta = New DevExpress.XtraEditors.LabelControl
         Me.txtNumero = New System.Windows.Forms.TextBox
-        Me.btnExtra5 = New DevExpress.XtraEditors.SimpleButton
-        Me.btnExtra10 = New DevExpress.XtraEditors.SimpleButton
+        Me.btnExtraValore = New DevExpress.XtraEditors.SimpleButton
+        Me.btnApplicaPromo = New DevExpress.XtraEditors.SimpleButton
         Me.btnAdd = New DevExpress.XtraEditors.SimpleButton
         Me.gcOrdine = New DevExpress.XtraGrid.GridControl
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
@@ -296,8 +296,8 @@ Partial Class ordineForm
         Me.LayoutControl1.Controls.Add(Me.lblDitta2)
         Me.LayoutControl1.Controls.Add(Me.lblDitta)
         Me.LayoutControl1.Controls.Add(Me.txtNumero)
-        Me.LayoutControl1.Controls.Add(Me.btnExtra5)
-        Me.LayoutControl1.Controls.Add(Me.btnExtra10)
+        Me.LayoutControl1.Controls.Add(Me.btnExtraValore)
+        Me.LayoutControl1.Controls.Add(Me.btnApplicaPromo)
         Me.LayoutControl1.Controls.Add(Me.btnAdd)
         Me.LayoutControl1.Controls.Add(Me.gcOrdine)
         Me.LayoutControl1.Controls.Add(Me.txtSconto2)
@@ -664,23 +664,23 @@ Partial Class ordineForm
         Me.txtNumero.Size = New System.Drawing.Size(308, 20)
         Me.txtNumero.TabIndex = 24
         '
-        'btnExtra5
+        'btnExtraValore
         '
-        Me.btnExtra5.Location = New System.Drawing.Point(356, 119)
-        Me.btnExtra5.Name = "btnExtra5"
-        Me.btnExtra5.Size = New System.Drawing.Size(143, 22)
-        Me.btnExtra5.StyleController = Me.LayoutControl1
-        Me.btnExtra5.TabIndex = 22
-        Me.btnExtra5.Text = "EXTRA VALORE ORDINE"
+        Me.btnExtraValore.Location = New System.Drawing.Point(356, 119)
+        Me.btnExtraValore.Name = "btnExtraValore"
+        Me.btnExtraValore.Size = New System.Drawing.Size(143, 22)
+        Me.btnExtraValore.StyleController = Me.LayoutControl1
+        Me.btnExtraValore.TabIndex = 22
+        Me.btnExtraValore.Text = "EXTRA VALORE ORDINE"
         '
-        'btnExtra10
+        'btnApplicaPromo
         '
-        Me.btnExtra10.Location = New System.Drawing.Point(209, 119)
-        Me.btnExtra10.Name = "btnExtra10"
-        Me.btnExtra10.Size = New System.Drawing.Size(143, 22)
-        Me.btnExtra10.StyleController = Me.LayoutControl1
-        Me.btnExtra10.TabIndex = 21
-        Me.btnExtra10.Text = "APPLICA EXTRA PROMO"
+        Me.btnApplicaPromo.Location = New System.Drawing.Point(209, 119)
+        Me.btnApplicaPromo.Name = "btnApplicaPromo"
+        Me.btnApplicaPromo.Size = New System.Drawing.Size(143, 22)
+        Me.btnApplicaPromo.StyleController = Me.LayoutControl1
+        Me.btnApplicaPromo.TabIndex = 21
+        Me.btnApplicaPromo.Text = "APPLICA EXTRA PROMO"
         '
         'btnAdd
         '
@@ -1421,7 +1421,7 @@ Partial Class ordineForm
         '
         'lciApplicaPromo
         '
-        Me.lciApplicaPromo.Control = Me.btnExtra10
+        Me.lciApplicaPromo.Control = Me.btnApplicaPromo
         Me.lciApplicaPromo.CustomizationFormText = "LayoutControlItem13"
         Me.lciApplicaPromo.Location = New System.Drawing.Point(185, 73)
         Me.lciApplicaPromo.MaxSize = New System.Drawing.Size(147, 26)
@@ -1436,7 +1436,7 @@ Partial Class ordineForm
         '
         'lciExtraValore
         '
-        Me.lciExtraValore.Control = Me.btnExtra5
+        Me.lciExtraValore.Control = Me.btnExtraValore
         Me.lciExtraValore.CustomizationFormText = "LayoutControlItem15"
         Me.lciExtraValore.Location = New System.Drawing.Point(332, 73)
         Me.lciExtraValore.MaxSize = New System.Drawing.Size(147, 26)

@@ -243,7 +243,7 @@ Public Class ordiniForm
         Next
     End Sub
 
-    Private Sub BarEditItem1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles beiVisualizza.EditValueChanged
+    Private Sub beiVisualizza_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles beiVisualizza.EditValueChanged
         ' The combo holds only FiltroInfo items, and typing into it is disabled.
         Dim item As FiltroInfo = DirectCast(beiVisualizza.EditValue, FiltroInfo)
 

@@ -84,7 +84,7 @@ Partial Friend Class MyApplication
         'Verifica se la tabella di versionamento solversion è presente
         'nel caso non fosse presente esegue la creazione e rende disponibile
         'il sistema di versionamento
-        Dim flagTableExits As Boolean = False
+        Dim flagTableExists As Boolean = False
         Using con As New System.Data.OleDb.OleDbConnection(My.Settings.prinevikConnectionString)
             Dim table As DataTable
             con.Open()
@@ -93,7 +93,7 @@ Partial Friend Class MyApplication
                 ' The table is created as SOLVERSION, so the name is lowercased before comparing
                 ' to match it in any letter case.
                 If table.Rows(i)("TABLE_NAME").ToString.ToLower = "solversion" Then
-                    flagTableExits = True
+                    flagTableExists = True
                     Exit For
                 End If
             Next
@@ -101,7 +101,7 @@ Partial Friend Class MyApplication
         End Using
         ' A newly created version table is seeded at 2100 by MakeVersionTable, so a database
         ' without it skips every step up to Upgrade2100 and starts at Upgrade2200.
-        If flagTableExits = False Then
+        If flagTableExists = False Then
             MakeVersionTable()
         End If
         Dim moduleVersion As String = GetModuleVersion("DB")
