@@ -8,8 +8,6 @@ Public Class ClienteService
     ''' several rows match, the last one read wins.
     ''' </summary>
     Public Shared Function GetCliente(COD_CF As String) As ClienteInfo
-        Dim connString As String = My.Settings.prinevikConnectionString
-
         Dim retVal As New ClienteInfo
 
         Dim p As New OleDbParameter()
@@ -61,7 +59,6 @@ Public Class ClienteService
             Dim testGet As ClienteInfo = GetCliente("-1")
             If String.IsNullOrEmpty(testGet.COD_CF) Then CreaClienteDefault()
         End If
-        Dim connString As String = My.Settings.prinevikConnectionString
         Using conn As New OleDbConnection(My.Settings.prinevikConnectionString)
             Dim tCMDText As New Text.StringBuilder()
             ' Only the main address and contact columns are written. Payment, carrier, destination

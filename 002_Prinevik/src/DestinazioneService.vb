@@ -8,8 +8,6 @@ Public Class DestinazioneService
 ''' </summary>
 Public Shared Function GetDestinazione(ByVal COD_CF As String, ByVal NUMDEST As String) As DestinazioneInfo
 
-    Dim prinevikConnectionString As String = My.Settings.prinevikConnectionString
-
     Dim result As New DestinazioneInfo
 
     ' OleDb binds ? placeholders by position, not by name, so parameters must be added in the same
@@ -60,8 +58,6 @@ End Function
 ''' </summary>
 Public Shared Function GetDestinazioni(ByVal COD_CF As String) As List(Of DestinazioneInfo)
 
-    Dim prinevikConnectionString As String = My.Settings.prinevikConnectionString
-
     Dim result As New List(Of DestinazioneInfo)
 
     Dim sql As String = "SELECT * FROM DESTINAZIONI "
@@ -105,7 +101,6 @@ End Function
 ''' </summary>
 Public Shared Sub UpdateDestinazioneDefault(ByVal numDest As String, ByVal flagSeDestDefault As String)
 
-    Dim prinevikConnectionString As String = My.Settings.prinevikConnectionString
     Using dbconn As New OleDbConnection(My.Settings.prinevikConnectionString)
         Dim sql As New StringBuilder
         sql.Append("UPDATE DESTINAZIONI SET ")

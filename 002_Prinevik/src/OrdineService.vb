@@ -141,9 +141,8 @@ Public Class OrdineService
 
 
 			'------------------------------------------------------------4. un ultimo invio a me stesso
-			Dim EmailCCCliente As String = objOrdine.EMAILCC
 			Dim dest As New DnnService.ArrayOfString
-			If EmailCCCliente.Length > 0 Then
+			If objOrdine.EMAILCC.Length > 0 Then
 				' Constructing MailAddress throws FormatException on a malformed address. That
 				' stops the method here, after the first message is already queued, before the web
 				' service call, and without marking the order as sent.
@@ -173,10 +172,9 @@ Public Class OrdineService
 				'Errore di compilazione Can't call the server Endpoint method "InserisciOrdine" due to problems making the method signature compatible with WCF serialization.
 				'{"Non è possibile enumerare valori di tipo 'System.Decimal'."}
 				'farla semplice con una wrapper di cui creo un proxy([reference.cs] classe partial
-				Dim objOrdineBrideVik = objOrdine
 				Dim ordiniLst As New List(Of RigaOrdineTargetV4)
 
-				Dim destinazioneOrdineTarget As DestinazioneInfo = codificaDestinazioneDaDbSicuADbTarget(objOrdineBrideVik.Cliente, objOrdineBrideVik.Destinazione.NUMDEST, objOrdineBrideVik.Destinazione.DESCRIZIONE, objOrdineBrideVik.Destinazione.INDIRIZZO, objOrdineBrideVik.Destinazione.CAP, objOrdineBrideVik.Destinazione.COMUNE, objOrdineBrideVik.Destinazione.PROVINCIA, objOrdineBrideVik.Destinazione.DESTINAZIONEALTERNATIVA_RIFDESTMERCE)
+				Dim destinazioneOrdineTarget As DestinazioneInfo = codificaDestinazioneDaDbSicuADbTarget(objOrdine.Cliente, objOrdine.Destinazione.NUMDEST, objOrdine.Destinazione.DESCRIZIONE, objOrdine.Destinazione.INDIRIZZO, objOrdine.Destinazione.CAP, objOrdine.Destinazione.COMUNE, objOrdine.Destinazione.PROVINCIA, objOrdine.Destinazione.DESTINAZIONEALTERNATIVA_RIFDESTMERCE)
 				Dim NUMDESTINAZIONE As String = ""
 				Dim DESCRIZIONEDESTINAZIONEMERCE As String = ""
 				Dim DESTINAZIONEMERCECAP As String = ""
@@ -203,7 +201,7 @@ Public Class OrdineService
 					RIFERIMENTO_DEST_MERCE = destinazioneOrdineTarget.DESTINAZIONEALTERNATIVA_RIFDESTMERCE
 				End If
 
-				For Each rigainfo In objOrdineBrideVik.Righe
+				For Each rigainfo In objOrdine.Righe
 					Dim rigaTarget = New RigaOrdineTargetV4
 					rigaTarget.COD_CF = objOrdine.Cliente.COD_CF
 					rigaTarget.COD_ART = rigainfo.CdArt
@@ -212,12 +210,12 @@ Public Class OrdineService
 					' out as 15.
 					rigaTarget.SCONTO = rigainfo.Sconto2 * 100
 					rigaTarget.NOTE_INT = String.Empty
-					rigaTarget.NUM_ORDINE_CLIENTE = objOrdineBrideVik.Numero
-					rigaTarget.DATA_ORDINE_CLIENTE = objOrdineBrideVik.DataOrdine
-					rigaTarget.DATA_CONSEGNA = objOrdineBrideVik.Consegna
+					rigaTarget.NUM_ORDINE_CLIENTE = objOrdine.Numero
+					rigaTarget.DATA_ORDINE_CLIENTE = objOrdine.DataOrdine
+					rigaTarget.DATA_CONSEGNA = objOrdine.Consegna
 					' With an empty subjectIfOper this gives "[S-42]" for order 42. For an agent
 					' user whose name is "op1" it gives "[S-op1-42]".
-					rigaTarget.RIFERIMENTO = String.Format("[S{0}-{1}]", subjectIfOper, objOrdineBrideVik.IdOrdine)
+					rigaTarget.RIFERIMENTO = String.Format("[S{0}-{1}]", subjectIfOper, objOrdine.IdOrdine)
 					rigaTarget.NUMDESTINAZIONE = NUMDESTINAZIONE
 					rigaTarget.DESCRIZIONEDESTINAZIONEMERCE = DESCRIZIONEDESTINAZIONEMERCE
 					rigaTarget.DESTINAZIONEMERCECAP = DESTINAZIONEMERCECAP
@@ -491,16 +489,14 @@ Public Class OrdineService
 					.Pos = rd("POS")
 					.DescrPromo = rd("DESCRPROMO").ToString
 
-					Dim tmp As String = rd("PESO").ToString
 					'VECI28	VEC1.2 8PIE P.I7FPT70C05GRBVECS0L+O.FAULT 301DX	16	0	41,00	0,70	0,00	106	1	VEC 
 					'Ricerca record sostituisce ,00 al peso
-					Decimal.TryParse(tmp, .Peso)
+					Decimal.TryParse(rd("PESO").ToString, .Peso)
 
 					'giacenza
-					Dim tmp2 As String = rd("GIACENZA").ToString
 					Dim val As Integer
 					' Empty or non-numeric GIACENZA text gives a stock of 0.
-					Integer.TryParse(tmp2, val)
+					Integer.TryParse(rd("GIACENZA").ToString, val)
 					.Giacenza = val
 
 					.Composto = rd("COMPOSTO")
@@ -534,7 +530,7 @@ Public Class OrdineService
 
 		Using cn As OleDbConnection = New OleDbConnection(My.Settings.prinevikConnectionString)
 			Dim cmd = New OleDbCommand("SELECT * FROM LISTINO WHERE CDART=?", cn)
-			cmd.Parameters.AddWithValue("CDART", CStr(cdart))
+			cmd.Parameters.AddWithValue("CDART", cdart)
 
 			cn.Open()
 

@@ -11,8 +11,7 @@ Public Class PrinevikServiceFactory
         ' this client.
         ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
         Dim endpoint As New EndpointAddress(New Uri(My.Settings.WebService))
-        Dim client = New PrinevikService.PrinevikServiceSoapClient(binding, endpoint)
-        Return client
+        Return New PrinevikService.PrinevikServiceSoapClient(binding, endpoint)
     End Function
 
     Public Shared Function CreaDnnService() As DnnService.PrinevikServiceSoapClient
@@ -20,8 +19,7 @@ Public Class PrinevikServiceFactory
         binding.MaxReceivedMessageSize = Integer.MaxValue
         ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
         Dim endpoint As New EndpointAddress(New Uri(My.Settings.WebServiceDNN))
-        Dim client = New DnnService.PrinevikServiceSoapClient(binding, endpoint)
-        Return client
+        Return New DnnService.PrinevikServiceSoapClient(binding, endpoint)
     End Function
 
 End Class

@@ -14,7 +14,7 @@ Public Class RigaInfo
     ''' </summary>
     Public ReadOnly Property PesoTotale As Decimal
         Get
-            Return Decimal.Round(CDec(Me.Qta * Me.Peso), 2, MidpointRounding.AwayFromZero)
+            Return Decimal.Round(Me.Qta * Me.Peso, 2, MidpointRounding.AwayFromZero)
         End Get
     End Property
 
@@ -131,10 +131,10 @@ Public Class RigaInfo
     ''' </summary>
     Private Sub compute()
         'applico gli sconti al prezzo unitario
-        _prezzoNetto = Decimal.Round(CDec((1 - Me.Sconto1) * (1 - Me.Sconto2) * _prezzo), 2, MidpointRounding.AwayFromZero)
+        _prezzoNetto = Decimal.Round((1 - Me.Sconto1) * (1 - Me.Sconto2) * _prezzo, 2, MidpointRounding.AwayFromZero)
         ' The amount is rounded once from the unrounded product, not taken as PrezzoNetto × Qta.
         ' Prezzo 0.99, Sconto1 0.5 and Qta 3 give PrezzoNetto 0.50 but ImportoNetto 1.49.
-        _importoNetto = Decimal.Round(CDec((1 - Me.Sconto1) * (1 - Me.Sconto2) * (_prezzo * Qta)), 2, MidpointRounding.AwayFromZero)
+        _importoNetto = Decimal.Round((1 - Me.Sconto1) * (1 - Me.Sconto2) * (_prezzo * Qta), 2, MidpointRounding.AwayFromZero)
     End Sub
 
     Public Property Sconto1 As Decimal

@@ -57,7 +57,6 @@ Friend Module RigheOrdine
         ' Clearing the lookup returns early, so the previous article details stay on screen.
         If lkpListino.EditValue Is Nothing Then Exit Sub
         Dim dtArticolo As New DataTable("listino")
-        Dim conString As String = My.Settings.prinevikConnectionString
         Dim pSearch As New OleDbParameter
 
         With pSearch
@@ -65,7 +64,7 @@ Friend Module RigheOrdine
             .Value = lkpListino.EditValue.ToString()
         End With
 
-        Using DbConn As New OleDbConnection(conString)
+        Using DbConn As New OleDbConnection(My.Settings.prinevikConnectionString)
             Dim cmdArticolo As New OleDbCommand("SELECT * FROM LISTINO WHERE CDART=?", DbConn)
             cmdArticolo.Parameters.Add(pSearch)
 
@@ -81,9 +80,9 @@ Friend Module RigheOrdine
                 ' Stock is flagged when its date is more than 7 days old. Example: data on the 1st
                 ' gives the 8th, which is before today the 9th, so it is flagged. Exactly 7 days
                 ' old is not flagged.
-                If DateAdd(DateInterval.Day, 7, CDate(reader("DATA"))) < Now.Date Then
+                If DateAdd(DateInterval.Day, OrdineService.NumeroGiorniPrimaDiAvvisoGiacenzaVecchia, CDate(reader("DATA"))) < Now.Date Then
                     giacenza.Image = My.Resources.messagebox_warning16x16
-                    giacenza.OptionsToolTip.ToolTip = String.Format("Attenzione, giacenza non aggiornata da oltre {0} giorni", 7)
+                    giacenza.OptionsToolTip.ToolTip = String.Format("Attenzione, giacenza non aggiornata da oltre {0} giorni", OrdineService.NumeroGiorniPrimaDiAvvisoGiacenzaVecchia)
                 Else
                     giacenza.Image = Nothing
                     giacenza.OptionsToolTip.ToolTip = String.Empty
@@ -217,7 +216,7 @@ Friend Module RigheOrdine
 
     Public Sub ScriviRighe(conn As OleDbConnection, idOrdine As Integer, righe As List(Of RigaInfo))
         ' The 17 parameters are bound by position and must follow this column list.
-        Dim cmd2 As OleDb.OleDbCommand = New OleDb.OleDbCommand("INSERT INTO RIGHEORDINI (IDORDINE,CDART,DESCRIZIONE,UM,QTA,PREZZO,SC1,SC2,PREZZONETTO,IMPORTONETTO,PROMO,POS,DESCRPROMO,PESO,GIACENZA,COMPOSTO,NOTE_ARTICOLO) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", conn)
+        Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("INSERT INTO RIGHEORDINI (IDORDINE,CDART,DESCRIZIONE,UM,QTA,PREZZO,SC1,SC2,PREZZONETTO,IMPORTONETTO,PROMO,POS,DESCRPROMO,PESO,GIACENZA,COMPOSTO,NOTE_ARTICOLO) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", conn)
         ' One parameter set is built once and reused for every line; only the values
         ' change inside the loop.
         Dim riparam(16) As System.Data.OleDb.OleDbParameter
@@ -241,7 +240,7 @@ Friend Module RigheOrdine
         riparam(15) = New OleDb.OleDbParameter
         riparam(16) = New OleDb.OleDbParameter
 
-        cmd2.Parameters.AddRange(riparam)
+        cmd.Parameters.AddRange(riparam)
 
         Dim pos As Integer = 1
         For Each current As RigaInfo In righe
@@ -263,7 +262,7 @@ Friend Module RigheOrdine
             riparam(15).Value = current.Composto
             riparam(16).Value = current.Note_Articolo
 
-            cmd2.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
             pos += 1
         Next
     End Sub

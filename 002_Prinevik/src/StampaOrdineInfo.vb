@@ -202,7 +202,7 @@ Public Class StampaOrdineInfo
 
         ' A default destination is printed only when the customer has one flagged in the
         ' destination list. Otherwise both destination fields are left empty.
-        If ordineInfo.Destinazione.NUMDEST = CInt(DestinazioneInfo.CODICE_DEST_PREDEFINITA_INT) Then
+        If ordineInfo.Destinazione.NUMDEST = DestinazioneInfo.CODICE_DEST_PREDEFINITA_INT Then
             'VERIFICO SE è CODIFICATA IN DESTALT, ALTRIMENTI METTO VUOTO
             If Not DestinazioneInfo.SeDestinazionePredefinitaCodificataInDestAlternative(ordineInfo.Cliente) Then
                 Me.Destinazione = ""

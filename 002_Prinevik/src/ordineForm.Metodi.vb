@@ -174,18 +174,18 @@ Partial Public Class ordineForm
                     queryUpdate.Append("SET EMAILCC=? ")
                     queryUpdate.Append("WHERE COD_CF=?")
 
-                    Dim cmd3 As New OleDb.OleDbCommand(queryUpdate.ToString, conn) With {
+                    Dim cmdEmailCC As New OleDb.OleDbCommand(queryUpdate.ToString, conn) With {
                         .CommandType = CommandType.Text
                     }
 
-                    Dim param3(1) As System.Data.OleDb.OleDbParameter
+                    Dim paramEmailCC(1) As System.Data.OleDb.OleDbParameter
 
-                    param3(0) = New OleDb.OleDbParameter("EMAILCC", txtEmailCC.Text)
-                    param3(1) = New OleDb.OleDbParameter("COD_CF", cliente.COD_CF)
+                    paramEmailCC(0) = New OleDb.OleDbParameter("EMAILCC", txtEmailCC.Text)
+                    paramEmailCC(1) = New OleDb.OleDbParameter("COD_CF", cliente.COD_CF)
 
-                    cmd3.Parameters.AddRange(param3)
+                    cmdEmailCC.Parameters.AddRange(paramEmailCC)
 
-                    cmd3.ExecuteNonQuery()
+                    cmdEmailCC.ExecuteNonQuery()
 
                 End If
                 conn.Close()

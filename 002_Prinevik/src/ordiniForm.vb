@@ -235,7 +235,7 @@ Public Class ordiniForm
     ''' Unchecking every link makes the check items act as a single-choice group.
     ''' </summary>
     Private Sub UncheckItemLinks(ByVal subItem As BarSubItem)
-        For Each link As BarItemLink In CType(subItem, BarCustomContainerItem).ItemLinks
+        For Each link As BarItemLink In subItem.ItemLinks
             Dim ch As BarCheckItemLink = TryCast(link, BarCheckItemLink)
             If ch IsNot Nothing AndAlso ch.Item.Down Then
                 ch.Item.Down = False
