@@ -97,14 +97,14 @@ Partial Public Class EditOrdineForm
         ' Two fixed entries go on top: -1 (default destination) and 0 (new destination).
         ' caricaDatiDestinazione branches on exactly these values.
         Dim _row0 As DataRow = _dtDest.NewRow
-        _row0("NUMDEST") = "-1"
-        _row0("DESCRIZIONE") = "------- PREDEFINITA -------"
+        _row0("NUMDEST") = DestinazioneInfo.CODICE_DEST_PREDEFINITA_STRING
+        _row0("DESCRIZIONE") = DestinazioneInfo.DESC_DEST_PREDEFINITA
 
         _dtDest.Rows.InsertAt(_row0, 0)
 
         Dim _row1 As DataRow = _dtDest.NewRow
-        _row1("NUMDEST") = "0"
-        _row1("DESCRIZIONE") = "------- NUOVA -------------"
+        _row1("NUMDEST") = DestinazioneInfo.CODICE_DEST_NUOVA_STRING
+        _row1("DESCRIZIONE") = DestinazioneInfo.DESC_DEST_NUOVA
 
         _dtDest.Rows.InsertAt(_row1, 1)
 
@@ -148,10 +148,10 @@ Partial Public Class EditOrdineForm
 
         ' Only the new destination (0) highlights the carrier and unlocks the address boxes. Both
         ' -1 and real destinations leave them plain and locked.
-        If _numDestinazione = "0" Then
+        If _numDestinazione = DestinazioneInfo.CODICE_DEST_NUOVA_STRING Then
             _seEvidenziare = True
             _seAbilitareInput = True
-        ElseIf _numDestinazione = "-1" Then
+        ElseIf _numDestinazione = DestinazioneInfo.CODICE_DEST_PREDEFINITA_STRING Then
             _seEvidenziare = False
             _seAbilitareInput = False
         Else
@@ -238,10 +238,10 @@ Partial Public Class EditOrdineForm
         Dim _tipoPorto As String : _tipoPorto = ""
 
         ' A new destination starts from an empty DestinazioneInfo for the user to fill in.
-        If numDest = "0" Then
+        If numDest = DestinazioneInfo.CODICE_DEST_NUOVA_STRING Then
             _tipoPorto = "FRANCO CON ADDEBITO" : _vettore = "BRT"
             _seEvidenziare = True : _seAbilitareInput = True
-        ElseIf numDest = "-1" Then
+        ElseIf numDest = DestinazioneInfo.CODICE_DEST_PREDEFINITA_STRING Then
             Dim _listOfDestinazioni As List(Of DestinazioneInfo) : _listOfDestinazioni = DestinazioneService.GetDestinazioni(codCliente)
 
             'ricerco la prima destinazione di default

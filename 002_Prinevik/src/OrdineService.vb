@@ -188,8 +188,8 @@ Public Class OrdineService
 				If destinazioneOrdineTarget IsNot Nothing Then
 					' NUMDEST 0 is a new goods destination and is sent as "N". Any other number is
 					' sent as its text.
-					If destinazioneOrdineTarget.NUMDEST = 0 Then
-						NUMDESTINAZIONE = "N"
+					If destinazioneOrdineTarget.NUMDEST = DestinazioneInfo.CODICE_DEST_NUOVA_INT Then
+						NUMDESTINAZIONE = DestinazioneInfo.CODICE_DEST_NUOVA_STRING_PER_TARGET
 					Else
 						NUMDESTINAZIONE = destinazioneOrdineTarget.NUMDEST.ToString()
 					End If
@@ -263,12 +263,12 @@ Public Class OrdineService
 		'160	(qualsiasi9	Normali	Da codificare in inserimento
 		'0	Dest merce	Da codificare in inserimento
 
-		If numDest = 0 Then
+		If numDest = DestinazioneInfo.CODICE_DEST_NUOVA_INT Then
 
 			'la dest di tipo merce come può essere descritta?
 			'Come numdest 0
 
-			destinazionePerInvio.NUMDEST = 0
+			destinazionePerInvio.NUMDEST = DestinazioneInfo.CODICE_DEST_NUOVA_INT
 			destinazionePerInvio.DESCRIZIONE = descDestMerce
 			destinazionePerInvio.INDIRIZZO = indiMerce
 			destinazionePerInvio.CAP = capMerce
@@ -276,7 +276,7 @@ Public Class OrdineService
 			destinazionePerInvio.PROVINCIA = provMerce
 			destinazionePerInvio.DESTINAZIONEALTERNATIVA_RIFDESTMERCE = riferimentoDestMerce
 
-		ElseIf numDest = -1 Then
+		ElseIf numDest = DestinazioneInfo.CODICE_DEST_PREDEFINITA_INT Then
 
 			If Not DestinazioneInfo.SeDestinazionePredefinitaCodificataInDestAlternative(objCliente) Then
 				' privata di nostra competenza da codificare in inserimento nuova
@@ -352,14 +352,14 @@ Public Class OrdineService
 		sb.Append("Fax: " & objOrdine.Cliente.FAX_CF & vbCrLf)
 		sb.Append("EMail: " & objOrdine.Cliente.E_MAIL_CF & vbCrLf)
 		' A -1 destination that is not coded among the alternatives prints an empty destination.
-		If objOrdine.Destinazione.NUMDEST = -1 Then
+		If objOrdine.Destinazione.NUMDEST = DestinazioneInfo.CODICE_DEST_PREDEFINITA_INT Then
 			'caso privata (non si vede)
 			If Not DestinazioneInfo.SeDestinazionePredefinitaCodificataInDestAlternative(objOrdine.Cliente) Then
 				sb.Append("Destinazione: " & vbCrLf)
 			Else
 				sb.Append("Destinazione: " & objOrdine.Destinazione.DESCRIZIONE_COMPLETA & vbCrLf)
 			End If
-		ElseIf objOrdine.Destinazione.NUMDEST = 0 Then
+		ElseIf objOrdine.Destinazione.NUMDEST = DestinazioneInfo.CODICE_DEST_NUOVA_INT Then
 			'caso nuova dest (da concorrenza)
 			sb.Append("Destinazione: " & "[NUOVA!] " & objOrdine.Destinazione.DESCRIZIONE_COMPLETA & vbCrLf)
 		Else
@@ -450,7 +450,7 @@ Public Class OrdineService
 						.PROVINCIA = destinazioneDefault.PROVINCIA
 						' A default destination of -1 has no alternative record to look up, so its
 						' reference stays empty.
-						If destinazioneDefault.NUMDEST <> -1 Then
+						If destinazioneDefault.NUMDEST <> DestinazioneInfo.CODICE_DEST_PREDEFINITA_INT Then
 
 							'if predefinita is -2 then finding it will not find it
 

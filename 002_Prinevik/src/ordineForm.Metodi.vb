@@ -295,16 +295,16 @@ Partial Public Class ordineForm
         '' Inserisco la destinazione predefinita
         Dim predef As DataRow = dt.NewRow()
 
-        predef("NUMDEST") = "-1"
-        predef("DESCRIZIONE") = "------- PREDEFINITA -------"
+        predef("NUMDEST") = DestinazioneInfo.CODICE_DEST_PREDEFINITA_STRING
+        predef("DESCRIZIONE") = DestinazioneInfo.DESC_DEST_PREDEFINITA
 
         dt.Rows.InsertAt(predef, 0)
 
         '' Inserisco la destinazione nuova
         Dim nuova As DataRow = dt.NewRow()
 
-        nuova("NUMDEST") = "0"
-        nuova("DESCRIZIONE") = "------- NUOVA -------------"
+        nuova("NUMDEST") = DestinazioneInfo.CODICE_DEST_NUOVA_STRING
+        nuova("DESCRIZIONE") = DestinazioneInfo.DESC_DEST_NUOVA
 
         dt.Rows.InsertAt(nuova, 1)
 
@@ -330,11 +330,11 @@ Partial Public Class ordineForm
 
         ' The default row is found by its display text, which must match the text set in
         ' bwDestinazioni_DoWork exactly.
-        lkpDestinazioni.EditValue = lkpDestinazioni.Properties.GetKeyValueByDisplayText("------- PREDEFINITA -------")
+        lkpDestinazioni.EditValue = lkpDestinazioni.Properties.GetKeyValueByDisplayText(DestinazioneInfo.DESC_DEST_PREDEFINITA)
 
         Dim codCliente As String = Convert.ToString(SearchLookUpEditCliente.EditValue)
         ' The default destination is loaded explicitly after the list is bound.
-        caricaDatiDestinazione(codCliente, "-1")
+        caricaDatiDestinazione(codCliente, DestinazioneInfo.CODICE_DEST_PREDEFINITA_STRING)
     End Sub
 
     ''' <summary>
@@ -430,12 +430,12 @@ Partial Public Class ordineForm
         Dim seEvidenziareTipoPortoVettore As Boolean = False, seAbilitareInputDestinazioneMerce As Boolean = False
         Dim tipoPorto As String = "", vettore As String = ""
 
-        If numDest = "0" Then
+        If numDest = DestinazioneInfo.CODICE_DEST_NUOVA_STRING Then
             tipoPorto = "FRANCO CON ADDEBITO"
             vettore = "BRT"
             seEvidenziareTipoPortoVettore = True
             seAbilitareInputDestinazioneMerce = True
-        ElseIf numDest = "-1" Then
+        ElseIf numDest = DestinazioneInfo.CODICE_DEST_PREDEFINITA_STRING Then
             objDestinazione = DestinazioneInfo.GetDestinazionePredefinita(objCliente)
             tipoPorto = objCliente.DES_TIPO_PORTO
             vettore = objCliente.RAGSOC_VETT
