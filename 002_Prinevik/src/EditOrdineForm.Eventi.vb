@@ -160,11 +160,11 @@ Partial Class EditOrdineForm
         _changed = True
     End Sub
 
-    Private Sub btnExtra10_Click(sender As Object, e As System.EventArgs) Handles btnApplicaPromo.Click
+    Private Sub btnApplicaPromo_Click(sender As Object, e As System.EventArgs) Handles btnApplicaPromo.Click
         If ApplicaScontoPromo(lkpPromo, txtScExtra, _objOrdine.Righe) Then gcOrdine.RefreshDataSource()
     End Sub
 
-    Private Sub btnExtra5_Click(sender As Object, e As System.EventArgs) Handles btnExtraValore.Click
+    Private Sub btnExtraValore_Click(sender As Object, e As System.EventArgs) Handles btnExtraValore.Click
         For Each riga As RigaInfo In _objOrdine.Righe
             riga.Sconto2 = CDec(txtScExtra.EditValue)
         Next

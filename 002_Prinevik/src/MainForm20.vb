@@ -119,7 +119,7 @@ Public Class MainForm20
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub bbiAboout_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAbout.ItemClick
+    Private Sub bbiAbout_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAbout.ItemClick
         Me.Cursor = Cursors.WaitCursor
         AboutBoxDialog.ShowDialog()
         AboutBoxDialog.BringToFront()

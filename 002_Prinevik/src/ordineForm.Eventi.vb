@@ -144,11 +144,11 @@ Partial Public Class ordineForm
         _changed = True
     End Sub
 
-    Private Sub btnExtra10_Click(sender As System.Object, e As System.EventArgs) Handles btnApplicaPromo.Click
+    Private Sub btnApplicaPromo_Click(sender As System.Object, e As System.EventArgs) Handles btnApplicaPromo.Click
         If ApplicaScontoPromo(lkpPromo, txtScExtra, righe) Then gcOrdine.RefreshDataSource()
     End Sub
 
-    Private Sub btnExtra5_Click(sender As System.Object, e As System.EventArgs) Handles btnExtraValore.Click
+    Private Sub btnExtraValore_Click(sender As System.Object, e As System.EventArgs) Handles btnExtraValore.Click
         ' Sets Sconto2 on every row, whatever its promotion, with no range check against the
         ' promotion limits.
         For Each riga As RigaInfo In righe
